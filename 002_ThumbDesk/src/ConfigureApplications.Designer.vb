@@ -1,0 +1,356 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ConfigureApplications
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Button_Icon = New System.Windows.Forms.Button()
+        Me.Button_Rename = New System.Windows.Forms.Button()
+        Me.Button_Down = New System.Windows.Forms.Button()
+        Me.Button_Up = New System.Windows.Forms.Button()
+        Me.Button_Remove = New System.Windows.Forms.Button()
+        Me.Button_Add = New System.Windows.Forms.Button()
+        Me.Button7 = New System.Windows.Forms.Button()
+        Me.OpenFileDialogIcon = New System.Windows.Forms.OpenFileDialog()
+        Me.OpenFileDialogOpenWith = New System.Windows.Forms.OpenFileDialog()
+        Me.Button_Uninstall = New System.Windows.Forms.Button()
+        Me.AppListBox = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        Me.Panel5 = New System.Windows.Forms.Panel()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.LabelWindowStateClose = New System.Windows.Forms.Label()
+        Me.Panel6 = New System.Windows.Forms.Panel()
+        Me.OpenFileDialogAdd = New System.Windows.Forms.OpenFileDialog()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.TimerHide = New System.Windows.Forms.Timer(Me.components)
+        Me.TimerShow = New System.Windows.Forms.Timer(Me.components)
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Button_Icon
+        '
+        Me.Button_Icon.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Icon.Enabled = False
+        Me.Button_Icon.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.Button_Icon.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Icon.Location = New System.Drawing.Point(245, 331)
+        Me.Button_Icon.Name = "Button_Icon"
+        Me.Button_Icon.Size = New System.Drawing.Size(119, 38)
+        Me.Button_Icon.TabIndex = 6
+        Me.Button_Icon.Text = "I&con"
+        Me.Button_Icon.UseVisualStyleBackColor = True
+        '
+        'Button_Rename
+        '
+        Me.Button_Rename.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Rename.Enabled = False
+        Me.Button_Rename.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.Button_Rename.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Rename.Location = New System.Drawing.Point(245, 287)
+        Me.Button_Rename.Name = "Button_Rename"
+        Me.Button_Rename.Size = New System.Drawing.Size(119, 38)
+        Me.Button_Rename.TabIndex = 5
+        Me.Button_Rename.Text = "R&ename"
+        Me.Button_Rename.UseVisualStyleBackColor = True
+        '
+        'Button_Down
+        '
+        Me.Button_Down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Down.Enabled = False
+        Me.Button_Down.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.Button_Down.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Down.Location = New System.Drawing.Point(245, 230)
+        Me.Button_Down.Name = "Button_Down"
+        Me.Button_Down.Size = New System.Drawing.Size(119, 38)
+        Me.Button_Down.TabIndex = 4
+        Me.Button_Down.Text = "Dow&n"
+        Me.Button_Down.UseVisualStyleBackColor = True
+        '
+        'Button_Up
+        '
+        Me.Button_Up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Up.Enabled = False
+        Me.Button_Up.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.Button_Up.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Up.Location = New System.Drawing.Point(245, 186)
+        Me.Button_Up.Name = "Button_Up"
+        Me.Button_Up.Size = New System.Drawing.Size(119, 38)
+        Me.Button_Up.TabIndex = 3
+        Me.Button_Up.Text = "U&p"
+        Me.Button_Up.UseVisualStyleBackColor = True
+        '
+        'Button_Remove
+        '
+        Me.Button_Remove.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Remove.Enabled = False
+        Me.Button_Remove.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.Button_Remove.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Remove.Location = New System.Drawing.Point(245, 129)
+        Me.Button_Remove.Name = "Button_Remove"
+        Me.Button_Remove.Size = New System.Drawing.Size(119, 38)
+        Me.Button_Remove.TabIndex = 2
+        Me.Button_Remove.Text = "&Remove"
+        Me.Button_Remove.UseVisualStyleBackColor = True
+        '
+        'Button_Add
+        '
+        Me.Button_Add.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Add.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.Button_Add.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Add.Location = New System.Drawing.Point(245, 85)
+        Me.Button_Add.Name = "Button_Add"
+        Me.Button_Add.Size = New System.Drawing.Size(119, 38)
+        Me.Button_Add.TabIndex = 1
+        Me.Button_Add.Text = "&Add"
+        Me.Button_Add.UseVisualStyleBackColor = True
+        '
+        'Button7
+        '
+        Me.Button7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button7.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Button7.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Button7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button7.Location = New System.Drawing.Point(245, 386)
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(119, 40)
+        Me.Button7.TabIndex = 1
+        Me.Button7.Text = "&Save changes"
+        Me.Button7.UseVisualStyleBackColor = False
+        '
+        'OpenFileDialogIcon
+        '
+        Me.OpenFileDialogIcon.Filter = "Icons|*.ico; *.png; *.exe"
+        Me.OpenFileDialogIcon.Title = "Choose an icon"
+        '
+        'OpenFileDialogOpenWith
+        '
+        Me.OpenFileDialogOpenWith.Filter = "Portable Applications|*.exe|All files|*.*"
+        Me.OpenFileDialogOpenWith.Title = "Choose portable application"
+        '
+        'Button_Uninstall
+        '
+        Me.Button_Uninstall.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Uninstall.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Button_Uninstall.Enabled = False
+        Me.Button_Uninstall.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.Button_Uninstall.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Uninstall.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button_Uninstall.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button_Uninstall.Location = New System.Drawing.Point(245, 31)
+        Me.Button_Uninstall.Name = "Button_Uninstall"
+        Me.Button_Uninstall.Size = New System.Drawing.Size(119, 38)
+        Me.Button_Uninstall.TabIndex = 7
+        Me.Button_Uninstall.Text = "&Uninstall"
+        Me.Button_Uninstall.UseVisualStyleBackColor = False
+        '
+        'AppListBox
+        '
+        Me.AppListBox.Alignment = System.Windows.Forms.ListViewAlignment.[Default]
+        Me.AppListBox.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.AppListBox.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.AppListBox.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2})
+        Me.AppListBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!)
+        Me.AppListBox.ForeColor = System.Drawing.Color.Black
+        Me.AppListBox.FullRowSelect = True
+        Me.AppListBox.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
+        Me.AppListBox.HideSelection = False
+        Me.AppListBox.LargeImageList = Me.ImageList1
+        Me.AppListBox.Location = New System.Drawing.Point(6, 6)
+        Me.AppListBox.MultiSelect = False
+        Me.AppListBox.Name = "AppListBox"
+        Me.AppListBox.Size = New System.Drawing.Size(217, 381)
+        Me.AppListBox.SmallImageList = Me.ImageList1
+        Me.AppListBox.TabIndex = 4
+        Me.AppListBox.TabStop = False
+        Me.AppListBox.UseCompatibleStateImageBehavior = False
+        Me.AppListBox.View = System.Windows.Forms.View.List
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "App"
+        Me.ColumnHeader1.Width = 242
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "Path"
+        Me.ColumnHeader2.Width = 369
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(33, 33)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'Panel5
+        '
+        Me.Panel5.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel5.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Panel5.Location = New System.Drawing.Point(0, 0)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(649, 1)
+        Me.Panel5.TabIndex = 22
+        '
+        'Panel4
+        '
+        Me.Panel4.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Panel4.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Panel4.Location = New System.Drawing.Point(0, 1)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(1, 482)
+        Me.Panel4.TabIndex = 23
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Location = New System.Drawing.Point(9, 6)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(83, 15)
+        Me.Label1.TabIndex = 20
+        Me.Label1.Text = "Manage Apps"
+        '
+        'Panel3
+        '
+        Me.Panel3.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Panel3.Location = New System.Drawing.Point(371, 1)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(1, 482)
+        Me.Panel3.TabIndex = 27
+        '
+        'LabelWindowStateClose
+        '
+        Me.LabelWindowStateClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LabelWindowStateClose.AutoSize = True
+        Me.LabelWindowStateClose.BackColor = System.Drawing.Color.Transparent
+        Me.LabelWindowStateClose.Font = New System.Drawing.Font("Webdings", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
+        Me.LabelWindowStateClose.ForeColor = System.Drawing.Color.Silver
+        Me.LabelWindowStateClose.Location = New System.Drawing.Point(343, 4)
+        Me.LabelWindowStateClose.Name = "LabelWindowStateClose"
+        Me.LabelWindowStateClose.Size = New System.Drawing.Size(25, 19)
+        Me.LabelWindowStateClose.TabIndex = 24
+        Me.LabelWindowStateClose.Text = "r"
+        '
+        'Panel6
+        '
+        Me.Panel6.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel6.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Panel6.Location = New System.Drawing.Point(-138, 434)
+        Me.Panel6.Name = "Panel6"
+        Me.Panel6.Size = New System.Drawing.Size(649, 1)
+        Me.Panel6.TabIndex = 28
+        '
+        'OpenFileDialogAdd
+        '
+        Me.OpenFileDialogAdd.Filter = "Portable Applications|*.exe|All files|*.*"
+        Me.OpenFileDialogAdd.Title = "Choose a portable application"
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel1.BackColor = System.Drawing.Color.White
+        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel1.Controls.Add(Me.AppListBox)
+        Me.Panel1.Location = New System.Drawing.Point(8, 31)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(231, 395)
+        Me.Panel1.TabIndex = 29
+        '
+        'TimerHide
+        '
+        Me.TimerHide.Interval = 10
+        '
+        'TimerShow
+        '
+        Me.TimerShow.Enabled = True
+        Me.TimerShow.Interval = 10
+        '
+        'ConfigureApplications
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(372, 435)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.Button_Uninstall)
+        Me.Controls.Add(Me.Panel6)
+        Me.Controls.Add(Me.Button7)
+        Me.Controls.Add(Me.Panel3)
+        Me.Controls.Add(Me.Button_Icon)
+        Me.Controls.Add(Me.Button_Add)
+        Me.Controls.Add(Me.Button_Rename)
+        Me.Controls.Add(Me.LabelWindowStateClose)
+        Me.Controls.Add(Me.Button_Down)
+        Me.Controls.Add(Me.Panel5)
+        Me.Controls.Add(Me.Button_Remove)
+        Me.Controls.Add(Me.Panel4)
+        Me.Controls.Add(Me.Button_Up)
+        Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "ConfigureApplications"
+        Me.Opacity = 0R
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Manage Apps"
+        Me.TopMost = True
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Button_Down As System.Windows.Forms.Button
+    Friend WithEvents Button_Up As System.Windows.Forms.Button
+    Friend WithEvents Button_Remove As System.Windows.Forms.Button
+    Friend WithEvents Button_Add As System.Windows.Forms.Button
+    Friend WithEvents Button_Icon As System.Windows.Forms.Button
+    Friend WithEvents Button_Rename As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialogIcon As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents OpenFileDialogOpenWith As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents LabelWindowStateClose As System.Windows.Forms.Label
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents AppListBox As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents Button_Uninstall As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialogAdd As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TimerHide As System.Windows.Forms.Timer
+    Friend WithEvents TimerShow As System.Windows.Forms.Timer
+End Class
