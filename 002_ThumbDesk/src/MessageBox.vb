@@ -1,0 +1,6 @@
+Public Class MessageBox
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Close()
+    End Sub
+End Class

@@ -1,0 +1,92 @@
+/*
+ * Stand-in for the Windows DLL entry points (user32, shell32) that ThumbDesk calls, for running
+ * it under Mono where no Windows DLL can be had. It is not Windows: it holds only the members the
+ * code calls, doing their plain work with Xlib and libgdiplus. ThumbDesk.vbproj builds it and
+ * writes the Mono config whose dllmap sends user32 and shell32 here.
+ */
+#include <stdint.h>
+#include <stdlib.h>
+#include <string.h>
+#include <sys/mman.h>
+#include <unistd.h>
+#include <X11/Xlib.h>
+
+/* From libgdiplus, which Mono's System.Drawing runs on. */
+extern int GdipCreateBitmapFromScan0(int width, int height, int stride, int format, void *scan0, void **bitmap);
+#define PIXEL_FORMAT_32BPP_ARGB 0x26200A
+
+/* The shell accepts every app bar message and leaves the proposed rectangle as it is. */
+int SHAppBarMessage(int message, void *data)
+{
+    return 1;
+}
+
+/* One id per string, the same in every process, in the range Windows gives (0xC000-0xFFFF). */
+int RegisterWindowMessage(const char *name)
+{
+    uint32_t hash = 2166136261u;
+    for (; *name; name++)
+        hash = (hash ^ (unsigned char)*name) * 16777619u;
+    return 0xC000 + (int)(hash % 0x4000);
+}
+
+/* Under Mono a form's handle is its X11 client window; its parent is the window that is moved. */
+int MoveWindow(Window window, int x, int y, int width, int height, int repaint)
+{
+    Display *display = XOpenDisplay(NULL);
+    if (display == NULL)
+        return 0;
+    Window root, parent, *children = NULL;
+    unsigned int count;
+    if (XQueryTree(display, window, &root, &parent, &children, &count) && parent != root)
+        window = parent;
+    if (children != NULL)
+        XFree(children);
+    XMoveResizeWindow(display, window, x, y, width, height);
+    XSync(display, False);
+    XCloseDisplay(display);
+    return 1;
+}
+
+/*
+ * A blank 32x32 icon for a file that exists, none for one that doesn't. The caller keeps the
+ * handle in a 32-bit Integer, so the bitmap's head is copied to memory below 2 GB and that
+ * address is the handle.
+ */
+int ExtractIconExA(const char *file, int index, int *large, int *small, int count)
+{
+    char *path = strdup(file);
+    for (char *c = path; *c; c++)
+        if (*c == '\\')
+            *c = '/';
+    int exists = access(path, F_OK) == 0;
+    free(path);
+    *large = 0;
+    *small = 0;
+    void *bitmap = NULL;
+    if (!exists || GdipCreateBitmapFromScan0(32, 32, 0, PIXEL_FORMAT_32BPP_ARGB, NULL, &bitmap) != 0)
+        return 0;
+    void *low = mmap(NULL, 4096, PROT_READ | PROT_WRITE, MAP_PRIVATE | MAP_ANONYMOUS | MAP_32BIT, -1, 0);
+    if (low == MAP_FAILED)
+        return 0;
+    memcpy(low, bitmap, 256);
+    *large = (int)(intptr_t)low;
+    *small = (int)(intptr_t)low;
+    return 1;
+}
+
+/* No Explorer window exists here, so none is found, closed or measured. */
+int FindWindowA(const char *className, const char *windowName)
+{
+    return 0;
+}
+
+int PostMessageA(int window, int message, int wParam, int lParam)
+{
+    return 0;
+}
+
+int GetWindowRect(void *window, void *rect)
+{
+    return 0;
+}
