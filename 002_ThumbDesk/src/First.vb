@@ -123,7 +123,8 @@ Public Class First
                 Dim item As New TaskBarItem
                 item.TopLevel = False
                 item.window = New Window With {.Process = p}
-                item.LabelName.Text = If(p.MainWindowTitle = "", p.ProcessName, p.MainWindowTitle)
+                ' A program with no main window has no title to show.
+                item.LabelName.Text = If(p.MainWindowHandle = IntPtr.Zero, p.ProcessName, p.MainWindowTitle)
                 Dim icon As Icon = StartmenuItem.ReturnIcon(executable, 0)
                 If icon IsNot Nothing Then item.IconBox.Image = icon.ToBitmap
                 item.LoadItem()

@@ -1,0 +1,82 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs the tests one after another on one UI thread, each with new default instances of the
+''' forms, and drives the message loop as the program's own would.
+''' </summary>
+Module Ui
+    Private ReadOnly jobs As New Concurrent.BlockingCollection(Of Action)
+    Private uiThread As Thread
+
+    Sub Run(ByVal body As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Thread(Sub()
+                                      For Each job As Action In jobs.GetConsumingEnumerable()
+                                          job()
+                                      Next
+                                  End Sub)
+            uiThread.IsBackground = True
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.Start()
+        End If
+        Dim failure As Exception = Nothing
+        Dim finished As New ManualResetEventSlim
+        Dim handler As ThreadExceptionEventHandler = Sub(sender, e) failure = e.Exception
+        jobs.Add(Sub()
+                     AddHandler Application.ThreadException, handler
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         RemoveHandler Application.ThreadException, handler
+                         ' Disposed forms give way to new default instances in the next test.
+                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                             f.Dispose()
+                         Next
+                         finished.Set()
+                     End Try
+                 End Sub)
+        finished.Wait()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString)
+    End Sub
+
+    ''' <summary>Runs the message loop until done holds, for ten seconds at most.</summary>
+    Function Pump(ByVal done As Func(Of Boolean)) As Boolean
+        Dim until As Date = Now.AddSeconds(10)
+        Do Until done() OrElse Now > until
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Return done()
+    End Function
+
+    ''' <summary>A new folder laid out as a stick by the installer's own install step.</summary>
+    Function InstallStick() As String
+        Dim stick As String = Path.GetTempPath & "stick" & Guid.NewGuid.ToString("N") & "/"
+        Directory.CreateDirectory(stick)
+        Installer.Forms.ProgressInstall.InstallLocation = stick
+        Installer.Forms.ProgressInstall.Show()
+        Assert.True(Pump(Function() Not Installer.Forms.ProgressInstall.Visible))
+        Return stick
+    End Function
+
+    ''' <summary>Starts ThumbDesk on the stick through its start form, and waits out the fade-in.</summary>
+    Sub StartDesk(ByVal stick As String)
+        Desk.Forms.First.USBDrivePath = stick
+        Desk.Forms.First.Show()
+        Assert.True(Pump(Function() Desk.Forms.Taskbar.Opacity >= 0.8))
+    End Sub
+
+    ''' <summary>Puts a native program on the stick as Apps\name.exe.</summary>
+    Function AddProgram(ByVal stick As String, ByVal name As String, ByVal original As String) As String
+        Process.Start("cp", original & " " & stick & "Apps/" & name & ".exe").WaitForExit()
+        Return stick & "Apps/" & name & ".exe"
+    End Function
+
+    ''' <summary>Raises ItemActivate on a list item, as a double click does.</summary>
+    Sub Activate(ByVal item As ListViewItem)
+        item.Selected = True
+        GetType(ListView).GetMethod("OnItemActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item.ListView, {EventArgs.Empty})
+    End Sub
+End Module
