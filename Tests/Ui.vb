@@ -42,8 +42,8 @@ Module Ui
     End Sub
 
     ''' <summary>Runs the message loop until done holds, for ten seconds at most.</summary>
-    Function Pump(ByVal done As Func(Of Boolean)) As Boolean
-        Dim until As Date = Now.AddSeconds(10)
+    Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
+        Dim until As Date = Now.AddSeconds(seconds)
         Do Until done() OrElse Now > until
             Application.DoEvents()
             Thread.Sleep(20)

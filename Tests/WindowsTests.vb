@@ -1,0 +1,145 @@
+Public Class WindowsTests
+    <Fact>
+    Sub LowSpaceWarningShowsOnAStickWithTenMegabytesOrLessFree()
+        ' ThumbDesk reads the drive from the path's first two characters ("E:"); under Linux "/z"
+        ' is the mount at /z, here an 8 MB file system.
+        Dim image As String = Path.GetTempPath & "small.img"
+        Process.Start("sh", "-c 'dd if=/dev/zero of=" & image & " bs=1M count=8 && mkfs.ext4 -qF " & image & " && mkdir -p /z && mount -o loop " & image & " /z'").WaitForExit()
+        Try
+            Run(Sub()
+                    Installer.Forms.ProgressInstall.InstallLocation = "/z/"
+                    Installer.Forms.ProgressInstall.Show()
+                    Assert.True(Pump(Function() Not Installer.Forms.ProgressInstall.Visible))
+                    StartDesk("/z/")
+                    Dim warning = Application.OpenForms.OfType(Of ThumbDesk.MessageBox).Single
+                    Assert.Contains("MB of space left on '/z", warning.Label1.Text)
+                    ChDir("/")
+                End Sub)
+        Finally
+            Process.Start("umount", "-l /z").WaitForExit()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub QuitWithForceEndsTheProgramsThenThumbDeskWithTheSettingsSaved()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                Dim program As Process = StartStubbornProgram(stick)
+                StartDesk(stick)
+                Assert.True(Pump(Function() Desk.Forms.Taskbar.FlowLayoutPanel1.Controls.Count = 1))
+                File.Delete(stick & "Apps/ThumbDesk-Settings/Settings.txt")
+                Desk.Forms.SafelyRemoveUSB.force = True
+                Desk.Forms.SafelyRemoveUSB.Show()
+                Desk.Forms.SafelyRemoveUSB.ButtonQuit.PerformClick()
+                Assert.Equal("QuitOnly", Desk.Forms.Taskbar.ExitMode)
+                Assert.True(Pump(Function() File.Exists(stick & "Apps/ThumbDesk-Settings/Settings.txt")))
+                Assert.True(program.HasExited)
+                Assert.True(Desk.Forms.Taskbar.Opacity <= 0)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub SafelyRemoveWaitsForTheProgramsToCloseThenRunsTheEjectTool()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                Dim program As Process = StartStubbornProgram(stick)
+                StartDesk(stick)
+                Assert.True(Pump(Function() Desk.Forms.Taskbar.FlowLayoutPanel1.Controls.Count = 1))
+                Dim ejectTool As String = Path.GetTempPath & "e.exe"
+                File.Delete(ejectTool)
+                Desk.Forms.SafelyRemoveUSB.Show()
+                Desk.Forms.SafelyRemoveUSB.ButtonRemove.PerformClick()
+                ' Without force the program is only asked to close; ThumbDesk waits for it.
+                Pump(Function() program.HasExited, 2)
+                Assert.False(program.HasExited)
+                Assert.Equal(1, Desk.Forms.Taskbar.FlowLayoutPanel1.Controls.Count)
+                program.Kill()
+                Assert.True(Pump(Function() File.Exists(ejectTool)))
+                Assert.Equal(File.ReadAllBytes(stick & "Apps/ThumbDesk-Settings/e999.txt"), File.ReadAllBytes(ejectTool))
+            End Sub)
+    End Sub
+
+    ''' <summary>A program on the stick that ignores being asked to close.</summary>
+    Private Function StartStubbornProgram(ByVal stick As String) As Process
+        Return Process.Start(AddProgram(stick, "Stubborn", "/bin/sh"), "-c ""trap '' TERM; sleep 60; true""")
+    End Function
+
+    <Fact>
+    Sub FileManagerBrowsesAndOpensAFileWithItsDefaultApp()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                File.WriteAllText(stick & "Documents/notes.txt", "")
+                File.WriteAllText(stick & "Documents/data.xyz", "")
+                File.SetLastWriteTime(stick & "Documents/notes.txt", #1/1/2000#)
+                AddProgram(stick, "Toucher", "/usr/bin/touch")
+                StartDesk(stick)
+                Desk.Forms.First.SetFilemanagerdefaultapps("txt#Apps/Toucher.exe")
+                Dim manager = Desk.Forms.FileManager
+                manager.Show()
+                Dim documents As ListViewItem = manager.FileListView.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Documents")
+                Assert.Equal("folder", documents.ImageKey)
+                Activate(documents)
+                Assert.Equal("Documents", manager.FilePathLabel.Text)
+                Dim listed = manager.FileListView.Items.Cast(Of ListViewItem).ToDictionary(Function(i) i.Text, Function(i) i.ImageKey)
+                Assert.Equal("document", listed("data.xyz"))
+                Activate(manager.FileListView.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "notes.txt"))
+                Assert.Equal("Documents", manager.FilePathLabel.Text)
+                Assert.True(Pump(Function() File.GetLastWriteTime(stick & "Documents/notes.txt").Year > 2000))
+                manager.ButtonUp.PerformClick()
+                Assert.Equal("", manager.FilePathLabel.Text)
+                Assert.Contains(manager.FileListView.Items.Cast(Of ListViewItem), Function(i) i.Text = "Documents")
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub FileWithoutDefaultAppOpensAsTheSystemOpensIt()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                File.WriteAllText(stick & "Documents/run.sh", "#!/bin/sh" & vbLf & "touch " & stick & "ran" & vbLf)
+                Process.Start("chmod", "+x " & stick & "Documents/run.sh").WaitForExit()
+                StartDesk(stick)
+                Desk.Forms.First.SetFilemanagerdefaultapps("txt#Apps/Toucher.exe")
+                Desk.Forms.FileManager.Show()
+                Desk.Forms.FileManager.FilePathLabel.Text = "Documents/run.sh"
+                Desk.Forms.FileManager.Refreshdata()
+                Assert.True(Pump(Function() File.Exists(stick & "ran")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub StartMenuSearchResultOpensItsFile()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                Directory.CreateDirectory(stick & "Documents/Letters")
+                File.WriteAllText(stick & "Documents/Letters/notes.txt", "")
+                File.SetLastWriteTime(stick & "Documents/Letters/notes.txt", #1/1/2000#)
+                AddProgram(stick, "Toucher", "/usr/bin/touch")
+                StartDesk(stick)
+                Desk.Forms.First.SetFilemanagerdefaultapps("txt#Apps/Toucher.exe")
+                Desk.Forms.Startmenu.Show()
+                Desk.Forms.Startmenu.TextBox1.Text = "notes"
+                Activate(Desk.Forms.Startmenu.ListViewSearch.Items.Cast(Of ListViewItem).Single)
+                Assert.True(Pump(Function() File.GetLastWriteTime(stick & "Documents/Letters/notes.txt").Year > 2000))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ChosenThemeShowsOnTheTaskbarAtOnce()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                Dim themes As String = stick & "Apps/ThumbDesk-Settings/Themes/"
+                Directory.CreateDirectory(themes & "Dark")
+                For Each image As String In Directory.GetFiles(themes & "Default")
+                    Using dark As New Bitmap(20, 20)
+                        dark.Save(themes & "Dark/" & Path.GetFileName(image), Imaging.ImageFormat.Png)
+                    End Using
+                Next
+                StartDesk(stick)
+                Desk.Forms.ThemeChooser.Show()
+                Desk.Forms.ThemeChooser.ThemeListBox.SelectedItem = "Dark"
+                Assert.Equal(20, Desk.Forms.Taskbar.Button5.Image.Width)
+                Assert.Equal(20, Desk.Forms.Taskbar.Panel1.BackgroundImage.Width)
+                Assert.Contains("theme=Dark", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
+            End Sub)
+    End Sub
+End Class
