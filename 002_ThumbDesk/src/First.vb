@@ -8,7 +8,7 @@ Public Class First
     ''' The folder that ThumbDesk.exe runs from, ending in a path separator ("E:\" at a stick's
     ''' root). Set before Taskbar is created, since Taskbar's field initializer reads it.
     ''' </summary>
-    Public USBDrivePath As String = Path.GetDirectoryName(GetType(First).Assembly.Location) & Path.DirectorySeparatorChar
+    Public USBDrivePath As String = Application.StartupPath.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
     ''' <summary>"name#path#icon" entries joined by "!".</summary>
     Public applications As String = ""
     ''' <summary>"ext#path" entries joined by "!".</summary>
