@@ -24,9 +24,7 @@ Public Class WindowsTests
     Sub QuitWithForceEndsTheProgramsThenThumbDeskWithTheSettingsSaved()
         Run(Sub()
                 Dim stick As String = InstallStick()
-                Dim program As Process = StartStubbornProgram(stick)
-                StartDesk(stick)
-                Assert.True(Pump(Function() Desk.Forms.Taskbar.FlowLayoutPanel1.Controls.Count = 1))
+                Dim program As Process = StartDeskFollowingAStubbornProgram(stick)
                 File.Delete(stick & "Apps/ThumbDesk-Settings/Settings.txt")
                 Desk.Forms.SafelyRemoveUSB.force = True
                 Desk.Forms.SafelyRemoveUSB.Show()
@@ -42,9 +40,7 @@ Public Class WindowsTests
     Sub SafelyRemoveWaitsForTheProgramsToCloseThenRunsTheEjectTool()
         Run(Sub()
                 Dim stick As String = InstallStick()
-                Dim program As Process = StartStubbornProgram(stick)
-                StartDesk(stick)
-                Assert.True(Pump(Function() Desk.Forms.Taskbar.FlowLayoutPanel1.Controls.Count = 1))
+                Dim program As Process = StartDeskFollowingAStubbornProgram(stick)
                 Dim ejectTool As String = Path.GetTempPath & "e.exe"
                 File.Delete(ejectTool)
                 Desk.Forms.SafelyRemoveUSB.Show()
@@ -59,9 +55,15 @@ Public Class WindowsTests
             End Sub)
     End Sub
 
-    ''' <summary>A program on the stick that ignores being asked to close.</summary>
-    Private Function StartStubbornProgram(ByVal stick As String) As Process
-        Return Process.Start(AddProgram(stick, "Stubborn", "/bin/sh"), "-c ""trap '' TERM; sleep 60; true""")
+    ''' <summary>
+    ''' Starts a program on the stick that ignores being asked to close, then ThumbDesk, which
+    ''' gives it a taskbar item.
+    ''' </summary>
+    Private Function StartDeskFollowingAStubbornProgram(ByVal stick As String) As Process
+        Dim program As Process = Process.Start(AddProgram(stick, "Stubborn", "/bin/sh"), "-c ""trap '' TERM; sleep 60; true""")
+        StartDesk(stick)
+        Assert.True(Pump(Function() Desk.Forms.Taskbar.FlowLayoutPanel1.Controls.Count = 1))
+        Return program
     End Function
 
     <Fact>

@@ -4,6 +4,6 @@
 ' and exits.
 Module Eject
     Sub Main()
-        Console.WriteLine("Safely removing the drive " & New IO.DriveInfo(Environment.CurrentDirectory).Name)
+        Console.WriteLine("Would safely remove the drive " & New IO.DriveInfo(Environment.CurrentDirectory).Name)
     End Sub
 End Module
