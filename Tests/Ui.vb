@@ -51,9 +51,9 @@ Module Ui
         Return done()
     End Function
 
-    ''' <summary>A new folder laid out as a stick by the installer's own install step.</summary>
-    Function InstallStick() As String
-        Dim stick As String = Path.GetTempPath & "stick" & Guid.NewGuid.ToString("N") & "/"
+    ''' <summary>A folder (by default a new one) laid out as a stick by the installer's own install step.</summary>
+    Function InstallStick(Optional ByVal stick As String = Nothing) As String
+        If stick Is Nothing Then stick = Path.GetTempPath & "stick" & Guid.NewGuid.ToString("N") & "/"
         Directory.CreateDirectory(stick)
         Installer.Forms.ProgressInstall.InstallLocation = stick
         Installer.Forms.ProgressInstall.Show()

@@ -7,10 +7,7 @@ Public Class WindowsTests
         Process.Start("sh", "-c 'dd if=/dev/zero of=" & image & " bs=1M count=8 && mkfs.ext4 -qF " & image & " && mkdir -p /z && mount -o loop " & image & " /z'").WaitForExit()
         Try
             Run(Sub()
-                    Installer.Forms.ProgressInstall.InstallLocation = "/z/"
-                    Installer.Forms.ProgressInstall.Show()
-                    Assert.True(Pump(Function() Not Installer.Forms.ProgressInstall.Visible))
-                    StartDesk("/z/")
+                    StartDesk(InstallStick("/z/"))
                     Dim warning = Application.OpenForms.OfType(Of ThumbDesk.MessageBox).Single
                     Assert.Contains("MB of space left on '/z", warning.Label1.Text)
                     ChDir("/")
