@@ -51,8 +51,11 @@ int MoveWindow(Window window, int x, int y, int width, int height, int repaint)
 /*
  * A blank 32x32 icon for a file that exists, none for one that doesn't. The caller keeps the
  * handle in a 32-bit Integer, so the bitmap's head is copied to memory below 2 GB and that
- * address is the handle.
+ * address is the handle. That memory is mapped a block at a time and handed out 256 bytes an icon.
  */
+#define LOW_BLOCK (1 << 20)
+static char *lowNext = NULL, *lowEnd = NULL;
+
 int ExtractIconExA(const char *file, int index, int *large, int *small, int count)
 {
     char *path = strdup(file);
@@ -66,12 +69,25 @@ int ExtractIconExA(const char *file, int index, int *large, int *small, int coun
     void *bitmap = NULL;
     if (!exists || GdipCreateBitmapFromScan0(32, 32, 0, PIXEL_FORMAT_32BPP_ARGB, NULL, &bitmap) != 0)
         return 0;
-    void *low = mmap(NULL, 4096, PROT_READ | PROT_WRITE, MAP_PRIVATE | MAP_ANONYMOUS | MAP_32BIT, -1, 0);
-    if (low == MAP_FAILED)
-        return 0;
-    memcpy(low, bitmap, 256);
-    *large = (int)(intptr_t)low;
-    *small = (int)(intptr_t)low;
+    if (lowNext == lowEnd)
+    {
+        /* A low address hint, honoured on every processor family when that range is free. */
+        void *hint = lowEnd != NULL ? lowEnd : (void *)0x10000000;
+        void *block = mmap(hint, LOW_BLOCK, PROT_READ | PROT_WRITE, MAP_PRIVATE | MAP_ANONYMOUS, -1, 0);
+        if (block == MAP_FAILED)
+            return 0;
+        if ((uintptr_t)block + LOW_BLOCK > 0x80000000u)
+        {
+            munmap(block, LOW_BLOCK);
+            return 0;
+        }
+        lowNext = block;
+        lowEnd = lowNext + LOW_BLOCK;
+    }
+    memcpy(lowNext, bitmap, 256);
+    *large = (int)(intptr_t)lowNext;
+    *small = (int)(intptr_t)lowNext;
+    lowNext += 256;
     return 1;
 }
 
