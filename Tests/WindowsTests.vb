@@ -116,8 +116,13 @@ Public Class WindowsTests
                 StartDesk(stick)
                 Desk.Forms.First.SetFilemanagerdefaultapps("txt#Apps/Toucher.exe")
                 Desk.Forms.Startmenu.Show()
+                ' Only file names are searched, not the folders that hold them.
+                Desk.Forms.Startmenu.TextBox1.Text = "Letters"
+                Assert.Empty(Desk.Forms.Startmenu.ListViewSearch.Items)
                 Desk.Forms.Startmenu.TextBox1.Text = "notes"
-                Activate(Desk.Forms.Startmenu.ListViewSearch.Items.Cast(Of ListViewItem).Single)
+                Dim result As ListViewItem = Desk.Forms.Startmenu.ListViewSearch.Items.Cast(Of ListViewItem).Single
+                Assert.Equal("notes.txt", result.Text)
+                Activate(result)
                 Assert.True(Pump(Function() File.GetLastWriteTime(stick & "Documents/Letters/notes.txt").Year > 2000))
             End Sub)
     End Sub

@@ -59,7 +59,7 @@ Public Class Startmenu
 
                         End If
                         ' For example, "Apps\VLC.exe" gives the name "VLC".
-                        appname = path.Substring(path.LastIndexOf("\") + 1)
+                        appname = path.Substring(path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                         appname = appname.Remove(appname.LastIndexOf("."))
                         apppath = path
                         AddAppToData(data, extdata, appname, apppath)
@@ -71,7 +71,7 @@ Public Class Startmenu
                                 data += "!"
                             End If
                             ' For example, "Apps\VLC\VLC.exe" under path "Apps\VLC" gives "VLC".
-                            appname = subfile.Replace(path + "\", "")
+                            appname = subfile.Replace(path + IO.Path.DirectorySeparatorChar, "")
                             appname = appname.Remove(appname.LastIndexOf("."))
                             apppath = subfile
                             AddAppToData(data, extdata, appname, apppath)
@@ -190,9 +190,9 @@ Public Class Startmenu
         For Each item In strFiles
 
             ' Matches on the file name only. String.Contains is case-sensitive.
-            If item.Substring(item.LastIndexOf("\") + 1).Contains(TextBox1.Text) Then
+            If item.Substring(item.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1).Contains(TextBox1.Text) Then
                 Dim lvi As New ListViewItem
-                lvi.Text = item.Substring(item.LastIndexOf("\") + 1)
+                lvi.Text = item.Substring(item.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                 ' Location holds the path relative to the drive root. ListViewSearch_ItemActivate
                 ' reads it back from sub-item 1.
                 lvi.SubItems.Add(item.Replace(First.USBDrivePath, ""))
