@@ -26,6 +26,34 @@ Public Class InstallerTests
     End Sub
 
     <Fact>
+    Sub FinishLaunchesTheInstalledThumbDeskOnlyWhenTicked()
+        For Each ticked As Boolean In {True, False}
+            Run(Sub()
+                    Dim window = Installer.Forms.Form1
+                    window.Show()
+                    Dim stick As String = InstallStick()
+                    Installer.Forms.ThankYou.CheckBox1.Checked = ticked
+                    Installer.Forms.ThankYou.Button1.PerformClick()
+                    Assert.True(window.IsDisposed)
+                    Dim launched As Process = Nothing
+                    Assert.Equal(ticked, Pump(Function() Running(stick & "ThumbDesk.exe", launched), If(ticked, 10, 1)))
+                    If ticked Then launched.Kill()
+                End Sub)
+        Next
+    End Sub
+
+    ''' <summary>Finds a process started with file (a managed .exe runs under mono) on its command line.</summary>
+    Private Function Running(ByVal file As String, ByRef found As Process) As Boolean
+        For Each p As Process In Process.GetProcesses()
+            Try
+                If IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace("\", "").Contains(file) Then found = p
+            Catch ex As IOException
+            End Try
+        Next
+        Return found IsNot Nothing
+    End Function
+
+    <Fact>
     Sub DriveEntryInstallsAtTheDriveRoot()
         Run(Sub()
                 Dim location = Installer.Forms.Loc

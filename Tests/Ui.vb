@@ -74,6 +74,12 @@ Module Ui
         Return stick & "Apps/" & name & ".exe"
     End Function
 
+    ''' <summary>Writes an executable shell script.</summary>
+    Sub WriteScript(ByVal file As String, ByVal commands As String)
+        IO.File.WriteAllText(file, "#!/bin/sh" & vbLf & commands & vbLf)
+        Process.Start("chmod", "+x " & file).WaitForExit()
+    End Sub
+
     ''' <summary>Raises ItemActivate on a list item, as a double click does.</summary>
     Sub Activate(ByVal item As ListViewItem)
         item.Selected = True

@@ -94,8 +94,7 @@ Public Class WindowsTests
     Sub FileWithoutDefaultAppOpensAsTheSystemOpensIt()
         Run(Sub()
                 Dim stick As String = InstallStick()
-                File.WriteAllText(stick & "Documents/run.sh", "#!/bin/sh" & vbLf & "touch " & stick & "ran" & vbLf)
-                Process.Start("chmod", "+x " & stick & "Documents/run.sh").WaitForExit()
+                WriteScript(stick & "Documents/run.sh", "touch " & stick & "ran")
                 StartDesk(stick)
                 Desk.Forms.First.SetFilemanagerdefaultapps("txt#Apps/Toucher.exe")
                 Desk.Forms.FileManager.Show()
@@ -124,6 +123,45 @@ Public Class WindowsTests
                 Assert.Equal("notes.txt", result.Text)
                 Activate(result)
                 Assert.True(Pump(Function() File.GetLastWriteTime(stick & "Documents/Letters/notes.txt").Year > 2000))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub DefaultAppsSavesTheTypesLeftAfterARemoveAndShowsTheFileManagerAgain()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                AddProgram(stick, "Toucher", "/usr/bin/touch")
+                StartDesk(stick)
+                Desk.Forms.First.SetFilemanagerdefaultapps("txt#Apps/Toucher.exe!htm#Apps/Toucher.exe!rtf#Apps/Toucher.exe")
+                Desk.Forms.FileManager.Show()
+                Desk.Forms.FileManager.ButtonDefaultApps.PerformClick()
+                Dim window = Desk.Forms.DefaultApplications
+                window.AppListBox.Items(1).Selected = True
+                window.Button_Remove.PerformClick()
+                window.Button7.PerformClick()
+                Assert.Contains("filemanagerdefaultapps=txt#Apps/Toucher.exe!rtf#Apps/Toucher.exe", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
+                Assert.True(window.IsDisposed)
+                Assert.True(Desk.Forms.FileManager.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ManageAppsSavesTheAppsInTheOrderLeftByUpAndDown()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                For Each name As String In {"A", "B", "C"}
+                    AddProgram(stick, name, "/bin/true")
+                Next
+                StartDesk(stick)
+                Desk.Forms.First.SetApplications("A#Apps/A.exe#Apps/A.exe!B#Apps/B.exe#Apps/B.exe!C#Apps/C.exe#Apps/C.exe")
+                Dim window = Desk.Forms.ConfigureApplications
+                window.Show()
+                window.AppListBox.Items(2).Selected = True
+                window.Button_Up.PerformClick()
+                window.AppListBox.Items(0).Selected = True
+                window.Button_Down.PerformClick()
+                window.Button7.PerformClick()
+                Assert.Contains("applications=C#Apps/C.exe#Apps/C.exe!A#Apps/A.exe#Apps/A.exe!B#Apps/B.exe#Apps/B.exe", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
             End Sub)
     End Sub
 
