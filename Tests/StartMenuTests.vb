@@ -31,9 +31,17 @@ Public Class StartMenuTests
                 Dim stick As String = InstallStick()
                 ' A native program that runs until it is ended, with no arguments, as an app does.
                 Process.Start("sh", "-c 'echo ""int pause(void); int main(void) { for (;;) pause(); }"" | gcc -x c -o " & stick & "Apps/Waiter.exe -'").WaitForExit()
+                Using icon As New Bitmap(7, 7)
+                    icon.Save(stick & "Apps/Waiter.png", Imaging.ImageFormat.Png)
+                End Using
                 StartDesk(stick)
+                ' As Change Icon saves a PNG on the stick for the app.
+                Desk.Forms.First.SetApplications("Waiter#Apps/Waiter.exe#Apps/Waiter.png")
+                Desk.Forms.First.SetScanned("Apps/Waiter.exe")
                 Desk.Forms.Startmenu.Show()
-                Desk.Forms.Startmenu.ApplicationsPanel.Controls.OfType(Of ThumbDesk.StartmenuItem).Single.RealStartMenuItem.PerformClick()
+                Dim menuItem As ThumbDesk.StartmenuItem = Desk.Forms.Startmenu.ApplicationsPanel.Controls.OfType(Of ThumbDesk.StartmenuItem).Single
+                Assert.Equal(7, menuItem.IconBox.Image.Width)
+                menuItem.RealStartMenuItem.PerformClick()
                 Dim items = Desk.Forms.Taskbar.FlowLayoutPanel1.Controls
                 Assert.True(Pump(Function() items.Count = 1))
                 Dim program As Process = CType(items(0), ThumbDesk.TaskBarItem).window.Process

@@ -166,6 +166,37 @@ Public Class WindowsTests
     End Sub
 
     <Fact>
+    Sub ManageAppsUninstallDeletesTheAppsFolderOrItsExecutableAlone()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                Directory.CreateDirectory(stick & "Apps/Foo")
+                File.WriteAllText(stick & "Apps/Foo/Foo.exe", "")
+                File.WriteAllText(stick & "Apps/Bar.exe", "")
+                StartDesk(stick)
+                Desk.Forms.First.SetApplications("Foo#Apps/Foo/Foo.exe#Apps/Foo/Foo.exe!Bar#Apps/Bar.exe#Apps/Bar.exe")
+                Dim window = Desk.Forms.ConfigureApplications
+                window.Show()
+                ' Answers Yes to each question, as a user does; the timer ticks while a box is open.
+                Using yes As New Timer With {.Interval = 100}
+                    AddHandler yes.Tick, Sub()
+                                             For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToArray
+                                                 box.Controls.OfType(Of Button).Single(Function(b) b.Text = "Yes").PerformClick()
+                                             Next
+                                         End Sub
+                    yes.Start()
+                    For Each app As String In {"Foo", "Bar"}
+                        window.AppListBox.Items(0).Selected = True
+                        window.Button_Uninstall.PerformClick()
+                    Next
+                End Using
+                Assert.Empty(window.AppListBox.Items)
+                Assert.False(Directory.Exists(stick & "Apps/Foo"))
+                Assert.False(File.Exists(stick & "Apps/Bar.exe"))
+                Assert.True(File.Exists(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub ChosenThemeShowsOnTheTaskbarAtOnce()
         Run(Sub()
                 Dim stick As String = InstallStick()

@@ -179,11 +179,11 @@ Public Class ConfigureApplications
         If MsgBox("Are you sure you want to uninstall this portable app?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
             Dim item As String = AppListBox.SelectedItems(0).SubItems(1).Text
             AppListBox.Items.Remove(AppListBox.SelectedItems(0))
-            Dim dirpath As String = item.Remove(item.LastIndexOf("\") + 1)
+            Dim dirpath As String = item.Remove(item.LastIndexOf(Path.DirectorySeparatorChar) + 1)
             ' When the app sits directly in the shared folder, only the executable is offered for
             ' deletion. "apps\foo.exe" gives "apps\", which compares equal to "apps", whereas
             ' "apps\Foo\foo.exe" gives "apps\Foo\" and the whole folder is offered.
-            If Not dirpath.Replace("\", "").ToLower = "apps" Then
+            If Not dirpath.Replace(Path.DirectorySeparatorChar, "").ToLower = "apps" Then
                 If MsgBox("Do you want to delete the directory '" & dirpath & "'?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
                     Try
                         Directory.Delete(dirpath, True)

@@ -48,8 +48,8 @@ Public Class StartmenuItem
 
         Else
             Try
-                ' Other paths are relative to the drive root, with doubled backslashes collapsed.
-                Me.IconBox.Image = Image.FromFile((First.USBDrivePath + "\" + IconPath).Replace("\\", "\"))
+                ' Other paths are relative to the drive root, with doubled separators collapsed.
+                Me.IconBox.Image = Image.FromFile((First.USBDrivePath + Path.DirectorySeparatorChar + IconPath).Replace(Path.DirectorySeparatorChar & Path.DirectorySeparatorChar, Path.DirectorySeparatorChar))
             Catch ex As Exception
 
             End Try
