@@ -44,4 +44,37 @@ Public Class DeskTests
                 Assert.True(program.HasExited)
             End Sub)
     End Sub
+
+    <Fact>
+    Sub ClickOnAProgramsItemGivesItsWindowTheFocus()
+        Run(Sub()
+                Dim stick As String = InstallStick()
+                ' A program with an X window that writes the file it is given when the window gets
+                ' the focus, not counting the focus that follows the pointer.
+                Dim source As String = Path.GetTempPath & "window.c"
+                File.WriteAllText(source, "#include <X11/Xlib.h>
+#include <stdio.h>
+int main(int argc, char **argv) {
+    Display *display = XOpenDisplay(NULL);
+    Window window = XCreateSimpleWindow(display, DefaultRootWindow(display), 0, 0, 100, 100, 0, 0, 0);
+    XSelectInput(display, window, FocusChangeMask);
+    XMapWindow(display, window);
+    for (XEvent event;;) {
+        XNextEvent(display, &event);
+        if (event.type == FocusIn && event.xfocus.detail != NotifyPointer)
+            fclose(fopen(argv[1], ""w""));
+    }
+}")
+                Process.Start("gcc", "-o " & stick & "Apps/Window.exe " & source & " -lX11").WaitForExit()
+                Dim program As Process = Process.Start(stick & "Apps/Window.exe", stick & "focused")
+                StartDesk(stick)
+                Dim items = Desk.Forms.Taskbar.FlowLayoutPanel1.Controls
+                Assert.True(Pump(Function() items.Count = 1))
+                Dim label As Label = CType(items(0), ThumbDesk.TaskBarItem).LabelName
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(label, {EventArgs.Empty})
+                Dim focused As Boolean = Pump(Function() File.Exists(stick & "focused"))
+                program.Kill()
+                Assert.True(focused)
+            End Sub)
+    End Sub
 End Class

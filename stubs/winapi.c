@@ -2,7 +2,8 @@
  * Stand-in for the Windows DLL entry points (user32, shell32) that ThumbDesk calls, for running
  * it under Mono where no Windows DLL can be had. It is not Windows: it holds only the members the
  * code calls, doing their plain work with Xlib and libgdiplus. ThumbDesk.vbproj builds it and
- * writes the Mono config whose dllmap sends user32 and shell32 here.
+ * writes the Mono config whose dllmap sends user32 and shell32 here. It also holds the X work of
+ * the stand-in for Visual Basic's AppActivate (stubs/AppActivate.vb), mapped as "winapi".
  */
 #include <stdint.h>
 #include <stdlib.h>
@@ -10,6 +11,7 @@
 #include <sys/mman.h>
 #include <unistd.h>
 #include <X11/Xlib.h>
+#include <X11/extensions/XRes.h>
 
 /* From libgdiplus, which Mono's System.Drawing runs on. */
 extern int GdipCreateBitmapFromScan0(int width, int height, int stride, int format, void *scan0, void **bitmap);
@@ -105,4 +107,78 @@ int PostMessageA(int window, int message, int wParam, int lParam)
 int GetWindowRect(void *window, void *rect)
 {
     return 0;
+}
+
+/* The PID of the client that owns the window, through the X-Resource extension; -1 if unknown. */
+static int WindowProcess(Display *display, Window window)
+{
+    XResClientIdSpec spec = {window, XRES_CLIENT_ID_PID_MASK};
+    XResClientIdValue *ids = NULL;
+    long count = 0;
+    int pid = -1;
+    if (XResQueryClientIds(display, 1, &spec, &count, &ids) != Success)
+        return -1;
+    for (long i = 0; i < count; i++)
+        if (XResGetClientIdType(&ids[i]) == XRES_CLIENT_ID_PID)
+            pid = XResGetClientPid(&ids[i]);
+    XResClientIdsDestroy(count, ids);
+    return pid;
+}
+
+/* The first viewable window at or below window that the process owns, or None. */
+static Window ProcessWindowBelow(Display *display, Window window, int pid)
+{
+    XWindowAttributes attributes;
+    if (!XGetWindowAttributes(display, window, &attributes) || attributes.map_state != IsViewable)
+        return None;
+    if (WindowProcess(display, window) == pid)
+        return window;
+    Window root, parent, *children = NULL, found = None;
+    unsigned int count = 0;
+    if (XQueryTree(display, window, &root, &parent, &children, &count))
+        for (unsigned int i = 0; i < count && found == None; i++)
+            found = ProcessWindowBelow(display, children[i], pid);
+    if (children != NULL)
+        XFree(children);
+    return found;
+}
+
+/* A window may go away while the tree is walked; that error is passed over. */
+static int IgnoreError(Display *display, XErrorEvent *error)
+{
+    return 0;
+}
+
+/*
+ * Raises the top-level window that holds the process's window (a window manager's frame, if
+ * any) and gives the process's window the input focus, which follows the pointer again once that
+ * window is gone. 0 if the process shows no window.
+ */
+int ActivateProcessWindow(int pid)
+{
+    Display *display = XOpenDisplay(NULL);
+    if (display == NULL)
+        return 0;
+    XErrorHandler previous = XSetErrorHandler(IgnoreError);
+    Window root = DefaultRootWindow(display), parent, *children = NULL;
+    Window window = ProcessWindowBelow(display, root, pid), top = window;
+    unsigned int count;
+    while (top != None && XQueryTree(display, top, &root, &parent, &children, &count) && parent != root)
+    {
+        if (children != NULL)
+            XFree(children);
+        children = NULL;
+        top = parent;
+    }
+    if (children != NULL)
+        XFree(children);
+    if (window != None)
+    {
+        XRaiseWindow(display, top);
+        XSetInputFocus(display, window, RevertToPointerRoot, CurrentTime);
+    }
+    XSync(display, False);
+    XSetErrorHandler(previous);
+    XCloseDisplay(display);
+    return window != None;
 }
