@@ -160,16 +160,12 @@ int ActivateProcessWindow(int pid)
     if (display == NULL)
         return 0;
     XErrorHandler previous = XSetErrorHandler(IgnoreError);
-    Window root = DefaultRootWindow(display), parent, *children = NULL;
-    Window window = ProcessWindowBelow(display, root, pid), top = window;
-    unsigned int count;
-    while (top != None && XQueryTree(display, top, &root, &parent, &children, &count) && parent != root)
-    {
-        if (children != NULL)
-            XFree(children);
-        children = NULL;
-        top = parent;
-    }
+    /* The root's children are the top-level windows; the one the window is found below is raised. */
+    Window root, parent, *children = NULL, window = None, top = None;
+    unsigned int count = 0;
+    if (XQueryTree(display, DefaultRootWindow(display), &root, &parent, &children, &count))
+        for (unsigned int i = 0; i < count && window == None; i++)
+            window = ProcessWindowBelow(display, top = children[i], pid);
     if (children != NULL)
         XFree(children);
     if (window != None)
