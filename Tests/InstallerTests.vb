@@ -2,7 +2,8 @@ Public Class InstallerTests
     <Fact>
     Sub InstallIntoACustomFolderWritesTheStick()
         Run(Sub()
-                Dim folder As String = Path.GetTempPath & "custom" & Guid.NewGuid.ToString("N")
+                ' An underscore in the folder's path stays as it is.
+                Dim folder As String = Path.GetTempPath & "custom_" & Guid.NewGuid.ToString("N")
                 Directory.CreateDirectory(folder)
                 Installer.Forms.Form1.Show()
                 Assert.True(Pump(Function() Installer.Forms.License.Visible))

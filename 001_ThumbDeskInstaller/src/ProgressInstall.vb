@@ -45,9 +45,9 @@ Public Class ProgressInstall
 
             ElseIf x.Key.StartsWith("th_") Then
                 ' After the prefix is removed, th_Dark___Blue_x becomes "Dark - Blue-x.png". The
-                ' replacements apply to the whole path, including InstallLocation.
-                File.WriteAllBytes((InstallLocation & "Apps\ThumbDesk-Settings\Themes\Default\" & _
-                                   x.Key.ToString.Substring(3) & ".png").Replace("___", " - ").Replace("_", "-"), x.Value)
+                ' replacements apply to the resource name alone, not to InstallLocation.
+                File.WriteAllBytes(InstallLocation & "Apps\ThumbDesk-Settings\Themes\Default\" & _
+                                   x.Key.ToString.Substring(3).Replace("___", " - ").Replace("_", "-") & ".png", x.Value)
             End If
         Next
 
