@@ -80,6 +80,18 @@ Module Ui
         Process.Start("chmod", "+x " & file).WaitForExit()
     End Sub
 
+    ''' <summary>Presses, in each box that opens, the first of these buttons it holds, as a user answers it; the timer ticks while a box is open.</summary>
+    Function Answer(ByVal ParamArray buttons As String()) As Windows.Forms.Timer
+        Dim presser As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler presser.Tick, Sub()
+                                     For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToArray
+                                         box.Controls.OfType(Of Button).FirstOrDefault(Function(b) buttons.Contains(b.Text))?.PerformClick()
+                                     Next
+                                 End Sub
+        presser.Start()
+        Return presser
+    End Function
+
     ''' <summary>Raises ItemActivate on a list item, as a double click does.</summary>
     Sub Activate(ByVal item As ListViewItem)
         item.Selected = True

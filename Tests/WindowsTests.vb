@@ -160,6 +160,10 @@ Public Class WindowsTests
                 window.Button_Up.PerformClick()
                 window.AppListBox.Items(0).Selected = True
                 window.Button_Down.PerformClick()
+                ' A cancelled rename keeps the name.
+                Using cancel As Timer = Answer("Cancel")
+                    window.Button_Rename.PerformClick()
+                End Using
                 window.Button7.PerformClick()
                 Assert.Contains("applications=C#Apps/C.exe#Apps/C.exe!A#Apps/A.exe#Apps/A.exe!B#Apps/B.exe#Apps/B.exe", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
             End Sub)
@@ -172,26 +176,31 @@ Public Class WindowsTests
                 Directory.CreateDirectory(stick & "Apps/Foo")
                 File.WriteAllText(stick & "Apps/Foo/Foo.exe", "")
                 File.WriteAllText(stick & "Apps/Bar.exe", "")
+                ' An executable that can't be deleted, as a locked one on Windows.
+                File.WriteAllText(stick & "Apps/Locked.exe", "")
+                Dim chattr As Process = Process.Start("chattr", "+i " & stick & "Apps/Locked.exe")
+                chattr.WaitForExit()
+                Assert.Equal(0, chattr.ExitCode)
                 StartDesk(stick)
-                Desk.Forms.First.SetApplications("Foo#Apps/Foo/Foo.exe#Apps/Foo/Foo.exe!Bar#Apps/Bar.exe#Apps/Bar.exe")
+                Desk.Forms.First.SetApplications("Foo#Apps/Foo/Foo.exe#Apps/Foo/Foo.exe!Bar#Apps/Bar.exe#Apps/Bar.exe!Locked#Apps/Locked.exe#Apps/Locked.exe")
                 Dim window = Desk.Forms.ConfigureApplications
                 window.Show()
-                ' Answers Yes to each question, as a user does; the timer ticks while a box is open.
-                Using yes As New Timer With {.Interval = 100}
-                    AddHandler yes.Tick, Sub()
-                                             For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToArray
-                                                 box.Controls.OfType(Of Button).Single(Function(b) b.Text = "Yes").PerformClick()
-                                             Next
-                                         End Sub
-                    yes.Start()
-                    For Each app As String In {"Foo", "Bar"}
-                        window.AppListBox.Items(0).Selected = True
-                        window.Button_Uninstall.PerformClick()
-                    Next
-                End Using
+                Try
+                    ' Answers Yes to each question and OK to the failure, as a user does.
+                    Using yes As Timer = Answer("Yes", "OK")
+                        For Each app As String In {"Foo", "Bar", "Locked"}
+                            window.AppListBox.Items(0).Selected = True
+                            window.Button_Uninstall.PerformClick()
+                        Next
+                    End Using
+                Finally
+                    Process.Start("chattr", "-i " & stick & "Apps/Locked.exe").WaitForExit()
+                End Try
                 Assert.Empty(window.AppListBox.Items)
                 Assert.False(Directory.Exists(stick & "Apps/Foo"))
                 Assert.False(File.Exists(stick & "Apps/Bar.exe"))
+                Assert.True(File.Exists(stick & "Apps/Locked.exe"))
+                Assert.True(window.TopMost)
                 Assert.True(File.Exists(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
             End Sub)
     End Sub

@@ -76,10 +76,11 @@ Public Class ConfigureApplications
 
     End Sub
     Private Sub AddPortableApp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Add.Click
-        ' TopMost is dropped so the dialog is not hidden behind this window. It is restored only
-        ' in FileOk, so cancelling leaves the window non-topmost.
+        ' TopMost is dropped so the dialog is not hidden behind this window, and restored once
+        ' the dialog closes, whether it was cancelled or not.
         Me.TopMost = False
         OpenFileDialogAdd.ShowDialog()
+        Me.TopMost = True
     End Sub
     Private Sub OpenFileDialogAdd_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogAdd.FileOk
         Me.TopMost = True
@@ -127,9 +128,10 @@ Public Class ConfigureApplications
     End Sub
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Rename.Click
         Me.TopMost = False
-        ' Cancelling the box returns an empty string, and that is applied as the name too.
+        ' Cancelling the box returns an empty string, which leaves the name as it is.
         Dim newname As String = InputBox("Choose a new name for this portable app")
         Me.TopMost = True
+        If newname = "" Then Exit Sub
         Dim index As Integer = AppListBox.SelectedItems(0).Index
         Dim SelectedListViewItem As ListViewItem = AppListBox.SelectedItems(0)
         AppListBox.Items.Remove(AppListBox.SelectedItems(0))
@@ -141,6 +143,7 @@ Public Class ConfigureApplications
     Private Sub ChangeIcon(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Icon.Click
         Me.TopMost = False
         OpenFileDialogIcon.ShowDialog()
+        Me.TopMost = True
 
     End Sub
     Private Sub OpenFileDialogIcon_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogIcon.FileOk
@@ -188,13 +191,17 @@ Public Class ConfigureApplications
                     Try
                         Directory.Delete(dirpath, True)
                     Catch ex As Exception
-
+                        MsgBox("The directory could not be deleted: " & ex.Message)
                     End Try
 
                 End If
             Else
                 If MsgBox("Do you want to delete the executable '" & item & "'?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
-                    File.Delete(item)
+                    Try
+                        File.Delete(item)
+                    Catch ex As Exception
+                        MsgBox("The executable could not be deleted: " & ex.Message)
+                    End Try
                 End If
 
             End If
