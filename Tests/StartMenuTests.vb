@@ -5,10 +5,14 @@ Public Class StartMenuTests
                 Dim stick As String = InstallStick()
                 AddProgram(stick, "Tool", "/bin/true")
                 AddProgram(stick, "VLC", "/bin/true")
+                ' A read-only folder is searched as any other.
+                Directory.CreateDirectory(stick & "Apps/Player")
+                AddProgram(stick, "Player/Player", "/bin/true")
+                Process.Start("chmod", "555 " & stick & "Apps/Player").WaitForExit()
                 StartDesk(stick)
                 Desk.Forms.Startmenu.Show()
                 Dim items = Desk.Forms.Startmenu.ApplicationsPanel.Controls
-                Assert.Equal({"Tool", "VLC"}, items.OfType(Of ThumbDesk.StartmenuItem).Select(Function(i) i.RealStartMenuItem.Text).OrderBy(Function(name) name))
+                Assert.Equal({"Player", "Tool", "VLC"}, items.OfType(Of ThumbDesk.StartmenuItem).Select(Function(i) i.RealStartMenuItem.Text).OrderBy(Function(name) name))
                 Assert.Contains("Tool#Apps/Tool.exe#Apps/Tool.exe", Desk.Forms.First.applications.Split("!"c))
                 Assert.Contains("Apps/VLC.exe", Desk.Forms.First.scanned.Split("!"c))
                 Assert.Contains("mp3#Apps/VLC.exe", Desk.Forms.First.filemanagerdefaultapps.Split("!"c))
@@ -16,6 +20,7 @@ Public Class StartMenuTests
                 ' With the programs gone, their entries and file types go too.
                 File.Delete(stick & "Apps/Tool.exe")
                 File.Delete(stick & "Apps/VLC.exe")
+                Directory.Delete(stick & "Apps/Player", True)
                 Desk.Forms.Startmenu.Close()
                 Desk.Forms.Startmenu.Show()
                 Assert.Equal("", Desk.Forms.First.applications)

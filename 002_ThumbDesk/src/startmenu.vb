@@ -52,7 +52,7 @@ Public Class Startmenu
 
                 ' A folder is searched one level deep for .exe files. Subfolders of it are not
                 ' searched.
-                If IO.File.GetAttributes(path) <> IO.FileAttributes.Directory Then
+                If (IO.File.GetAttributes(path) And IO.FileAttributes.Directory) <> IO.FileAttributes.Directory Then
                     If path.EndsWith(".exe") Then
                         If data.Length > 0 Then
                             data += "!"
@@ -88,7 +88,7 @@ Public Class Startmenu
         For Each item As String In scanned.Clone.split("!")
             If IO.Directory.Exists(item) = False And IO.File.Exists(item) = False Then
                 If scanned.Length > 0 Then
-                    scanned = scanned.Replace("!" + item, "").Replace(item + "!", "").Replace(item, "")
+                    scanned = String.Join("!", scanned.Split("!").Where(Function(other) other <> item))
                 End If
             End If
         Next
