@@ -75,11 +75,12 @@ Public Class DefaultApplications
     End Sub
 
     Private Sub AddPortableApp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Add.Click
-        ' TopMost is lowered so the input box and file dialog can appear above this window; only
-        ' FileOk raises it again.
+        ' TopMost is lowered so the input box and file dialog can appear above this window, and
+        ' raised again once they close. With no extension given, no program is asked for.
         TopMost = False
         newextension = InputBox("Choose the extension of the document type you would like to set the default app for ('htm' for webpages, 'rtf' for text files, etc.)")
-        OpenFileDialogAdd.ShowDialog()
+        If newextension <> "" Then OpenFileDialogAdd.ShowDialog()
+        TopMost = True
     End Sub
     Private Sub OpenFileDialogAdd_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogAdd.FileOk
         TopMost = True

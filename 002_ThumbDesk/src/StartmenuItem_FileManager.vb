@@ -6,8 +6,9 @@ Public Class StartmenuItem_FileManager
         IconBox1.Parent = FileManagerButton
         Try
             ' Reads the volume label of the drive root, e.g. F:\, and falls back to the generic
-            ' name on any failure.
-            FileManagerButton.Text = Dir(First.USBDrivePath.Substring(0, 3), FileAttribute.Volume) + " (" + First.USBDrivePath.Substring(0, 2).ToUpper() + ")"
+            ' name when the drive has none or on any failure.
+            Dim label As String = Dir(First.USBDrivePath.Substring(0, 3), FileAttribute.Volume)
+            FileManagerButton.Text = If(label = "", "My USB-Stick", label) + " (" + First.USBDrivePath.Substring(0, 2).ToUpper() + ")"
         Catch ex As Exception
             FileManagerButton.Text = "My USB-Stick (" + First.USBDrivePath.Substring(0, 2).ToUpper() + ")"
         End Try
