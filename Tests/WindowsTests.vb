@@ -153,7 +153,8 @@ Public Class WindowsTests
                     AddProgram(stick, name, "/bin/true")
                 Next
                 StartDesk(stick)
-                Desk.Forms.First.SetApplications("A#Apps/A.exe#Apps/A.exe!B#Apps/B.exe#Apps/B.exe!C#Apps/C.exe#Apps/C.exe")
+                ' B's icon file is gone.
+                Desk.Forms.First.SetApplications("A#Apps/A.exe#Apps/A.exe!B#Apps/B.exe#Documents/B.png!C#Apps/C.exe#Apps/C.exe")
                 Dim window = Desk.Forms.ConfigureApplications
                 window.Show()
                 window.AppListBox.Items(2).Selected = True
@@ -165,7 +166,7 @@ Public Class WindowsTests
                     window.Button_Rename.PerformClick()
                 End Using
                 window.Button7.PerformClick()
-                Assert.Contains("applications=C#Apps/C.exe#Apps/C.exe!A#Apps/A.exe#Apps/A.exe!B#Apps/B.exe#Apps/B.exe", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
+                Assert.Contains("applications=C#Apps/C.exe#Apps/C.exe!A#Apps/A.exe#Apps/A.exe!B#Apps/B.exe#Documents/B.png", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
             End Sub)
     End Sub
 
