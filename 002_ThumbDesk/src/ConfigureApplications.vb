@@ -65,16 +65,14 @@ Public Class ConfigureApplications
                 Dim ListViewItem1 As New ListViewItem
                 ListViewItem1.Text = ext.Split("#"c)(0)
                 ListViewItem1.SubItems.Add(ext.Split("#"c)(1))
-                ' An icon file that is gone gives Nothing, and ToBitmap throws; the catch lists the
-                ' app with no picture.
-                Try
-                    ImageList1.Images.Add(StartmenuItem.ReturnIcon(ext.Split("#"c)(2), 0, False).ToBitmap)
+                ' An icon file that is gone gives Nothing, and the app is listed with no picture.
+                Dim icon As Icon = StartmenuItem.ReturnIcon(ext.Split("#"c)(2), 0, False)
+                If icon IsNot Nothing Then
+                    ImageList1.Images.Add(icon.ToBitmap)
                     ' The icon path doubles as the image key, so the item finds its picture by that
                     ' path.
                     ImageList1.Images.SetKeyName(ImageList1.Images.Count - 1, ext.Split("#"c)(2))
-                Catch ex As Exception
-
-                End Try
+                End If
                 ListViewItem1.ImageKey = ext.Split("#"c)(2)
                 AppListBox.Items.Add(ListViewItem1)
             Next
