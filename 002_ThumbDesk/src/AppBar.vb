@@ -85,12 +85,12 @@ Public Class AppBar
         Dim abd As New AppBarData()
         abd.cbSize = Marshal.SizeOf(abd)
         abd.hWnd = Handle
-        abd.uEdge = 3
+        abd.uEdge = ABEdge.ABE_BOTTOM
 
-        If (abd.uEdge = 0) OrElse (abd.uEdge = 2) Then
+        If (abd.uEdge = ABEdge.ABE_LEFT) OrElse (abd.uEdge = ABEdge.ABE_RIGHT) Then
             abd.rc.top = 0
             abd.rc.bottom = SystemInformation.PrimaryMonitorSize.Height
-            If abd.uEdge = 0 Then
+            If abd.uEdge = ABEdge.ABE_LEFT Then
                 abd.rc.left = 0
                 abd.rc.right = Size.Width
             Else
@@ -98,12 +98,12 @@ Public Class AppBar
                 abd.rc.left = abd.rc.right - Size.Width
             End If
         Else
-            ' With uEdge = 3 the proposal covers the full screen width along the bottom. For
+            ' With ABE_BOTTOM the proposal covers the full screen width along the bottom. For
             ' example, on a 1920x1080 screen with a 40-pixel-high form, the proposal is (0, 1040,
             ' 1920, 1080).
             abd.rc.left = 0
             abd.rc.right = SystemInformation.PrimaryMonitorSize.Width
-            If abd.uEdge = 1 Then
+            If abd.uEdge = ABEdge.ABE_TOP Then
                 abd.rc.top = 0
                 abd.rc.bottom = Size.Height
             Else
@@ -114,30 +114,26 @@ Public Class AppBar
         ' ABM_QUERYPOS lets the shell shrink the proposed rectangle so it stays clear of the
         ' taskbar and other app bars. Only the edge facing the screen border is kept; the
         ' thickness is then restored below.
-        Dim r As Integer = SHAppBarMessage(CInt(ABMsg.ABM_QUERYPOS), abd)
+        SHAppBarMessage(ABMsg.ABM_QUERYPOS, abd)
 
 
         Select Case abd.uEdge
-            Case CInt(ABEdge.ABE_LEFT)
+            Case ABEdge.ABE_LEFT
                 abd.rc.right = abd.rc.left + Size.Width
-                Exit Select
-            Case CInt(ABEdge.ABE_RIGHT)
+            Case ABEdge.ABE_RIGHT
                 abd.rc.left = abd.rc.right - Size.Width
-                Exit Select
-            Case CInt(ABEdge.ABE_TOP)
+            Case ABEdge.ABE_TOP
                 abd.rc.bottom = abd.rc.top + Size.Height
-                Exit Select
-            Case CInt(ABEdge.ABE_BOTTOM)
+            Case ABEdge.ABE_BOTTOM
                 ' Top is measured back 40 pixels from the bottom the shell returned. If the
                 ' taskbar sits at the bottom, the bar stacks just above it instead of overlapping
                 ' it.
                 abd.rc.top = abd.rc.bottom - 40
-                Exit Select
         End Select
 
         ' The shell may adjust the rectangle again on ABM_SETPOS, so the window is moved to the
         ' rectangle as returned, not as requested.
-        r = SHAppBarMessage(CInt(ABMsg.ABM_SETPOS), abd)
+        SHAppBarMessage(ABMsg.ABM_SETPOS, abd)
         MoveWindow(abd.hWnd, abd.rc.left, abd.rc.top, abd.rc.right - abd.rc.left, abd.rc.bottom - abd.rc.top, -1)
     End Sub
 
@@ -154,7 +150,7 @@ Public Class AppBar
         m_callBack = RegisterWindowMessage("AppBarMessage")
         abd.uCallbackMessage = m_callBack
 
-        Dim ret = SHAppBarMessage(CInt(ABMsg.ABM_NEW), abd)
+        Dim ret = SHAppBarMessage(ABMsg.ABM_NEW, abd)
         ' ABM_NEW returns zero when registration fails, for example when this window is already
         ' registered.
         If ret = 0 Then
@@ -175,7 +171,7 @@ Public Class AppBar
         m_callBack = RegisterWindowMessage("AppBarMessage")
         abd.uCallbackMessage = m_callBack
 
-        Dim ret = SHAppBarMessage(CInt(ABMsg.ABM_REMOVE), abd)
+        SHAppBarMessage(ABMsg.ABM_REMOVE, abd)
         m_registered = False
     End Sub
 
@@ -183,9 +179,8 @@ Public Class AppBar
         ' Only position changes trigger a re-layout; all messages still reach the base handler.
         If m.Msg = m_callBack Then
             Select Case m.WParam.ToInt32()
-                Case CInt(ABNotify.ABN_POSCHANGED)
+                Case ABNotify.ABN_POSCHANGED
                     ABSetPos()
-                    Exit Select
             End Select
         End If
         MyBase.WndProc(m)
