@@ -24,7 +24,7 @@ Public Class DeskTests
                 StartDesk(InstallStick())
                 Assert.Equal(Screen.PrimaryScreen.Bounds.Height - 40, MyTaskBar.Top)
                 Assert.Equal(MyTaskBar.Top, Desk.Forms.Taskbar.Top)
-                Assert.Same(Desk.Forms.First.Startimg, Desk.Forms.Taskbar.Button5.Image)
+                Assert.Same(Desk.Forms.First.Startimg, Desk.Forms.Taskbar.StartButton.Image)
             End Sub)
     End Sub
 
@@ -34,7 +34,7 @@ Public Class DeskTests
                 Dim stick As String = InstallStick()
                 Dim program As Process = Process.Start(AddProgram(stick, "Sleeper", "/bin/sleep"), "60")
                 StartDesk(stick)
-                Dim items = Desk.Forms.Taskbar.FlowLayoutPanel1.Controls
+                Dim items = Desk.Forms.Taskbar.ItemsPanel.Controls
                 Assert.True(Pump(Function() items.Count = 1))
                 Dim item As ThumbDesk.TaskBarItem = items(0)
                 Assert.Equal(program.Id, item.window.Process.Id)
@@ -68,7 +68,7 @@ int main(int argc, char **argv) {
                 Process.Start("gcc", "-o " & stick & "Apps/Window.exe " & source & " -lX11").WaitForExit()
                 Dim program As Process = Process.Start(stick & "Apps/Window.exe", stick & "focused")
                 StartDesk(stick)
-                Dim items = Desk.Forms.Taskbar.FlowLayoutPanel1.Controls
+                Dim items = Desk.Forms.Taskbar.ItemsPanel.Controls
                 Assert.True(Pump(Function() items.Count = 1))
                 Dim label As Label = CType(items(0), ThumbDesk.TaskBarItem).LabelName
                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(label, {EventArgs.Empty})

@@ -47,7 +47,7 @@ Public Class StartMenuTests
                 Dim menuItem As ThumbDesk.StartmenuItem = Desk.Forms.Startmenu.ApplicationsPanel.Controls.OfType(Of ThumbDesk.StartmenuItem).Single
                 Assert.Equal(7, menuItem.IconBox.Image.Width)
                 menuItem.RealStartMenuItem.PerformClick()
-                Dim items = Desk.Forms.Taskbar.FlowLayoutPanel1.Controls
+                Dim items = Desk.Forms.Taskbar.ItemsPanel.Controls
                 Assert.True(Pump(Function() items.Count = 1))
                 Dim program As Process = CType(items(0), ThumbDesk.TaskBarItem).window.Process
                 Dim executable As String = program.MainModule.FileName

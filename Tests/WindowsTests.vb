@@ -45,7 +45,7 @@ Public Class WindowsTests
                 ' Without force the program is only asked to close; ThumbDesk waits for it.
                 Pump(Function() program.HasExited, 2)
                 Assert.False(program.HasExited)
-                Assert.Equal(1, Desk.Forms.Taskbar.FlowLayoutPanel1.Controls.Count)
+                Assert.Equal(1, Desk.Forms.Taskbar.ItemsPanel.Controls.Count)
                 program.Kill()
                 Assert.True(Pump(Function() File.Exists(ejectTool)))
                 Assert.Equal(File.ReadAllBytes(stick & "Apps/ThumbDesk-Settings/e999.txt"), File.ReadAllBytes(ejectTool))
@@ -59,7 +59,7 @@ Public Class WindowsTests
     Private Function StartDeskFollowingAStubbornProgram(ByVal stick As String) As Process
         Dim program As Process = Process.Start(AddProgram(stick, "Stubborn", "/bin/sh"), "-c ""trap '' TERM; sleep 60; true""")
         StartDesk(stick)
-        Assert.True(Pump(Function() Desk.Forms.Taskbar.FlowLayoutPanel1.Controls.Count = 1))
+        Assert.True(Pump(Function() Desk.Forms.Taskbar.ItemsPanel.Controls.Count = 1))
         Return program
     End Function
 
@@ -220,7 +220,7 @@ Public Class WindowsTests
                 StartDesk(stick)
                 Desk.Forms.ThemeChooser.Show()
                 Desk.Forms.ThemeChooser.ThemeListBox.SelectedItem = "Dark"
-                Assert.Equal(20, Desk.Forms.Taskbar.Button5.Image.Width)
+                Assert.Equal(20, Desk.Forms.Taskbar.StartButton.Image.Width)
                 Assert.Equal(20, Desk.Forms.Taskbar.Panel1.BackgroundImage.Width)
                 Assert.Contains("theme=Dark", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
             End Sub)

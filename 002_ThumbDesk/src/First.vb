@@ -105,7 +105,7 @@ Public Class First
     ''' </summary>
     Private Sub TimerFollowProcesses_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerFollowProcesses.Tick
         Dim followed As New List(Of Integer)
-        For Each item As TaskBarItem In Taskbar.FlowLayoutPanel1.Controls.OfType(Of TaskBarItem).ToArray
+        For Each item As TaskBarItem In Taskbar.ItemsPanel.Controls.OfType(Of TaskBarItem).ToArray
             If item.window.Process.HasExited Then
                 item.Dispose()
             Else
@@ -129,7 +129,7 @@ Public Class First
                 If icon IsNot Nothing Then item.IconBox.Image = icon.ToBitmap
                 item.LoadItem()
                 item.Dock = DockStyle.Left
-                Taskbar.FlowLayoutPanel1.Controls.Add(item)
+                Taskbar.ItemsPanel.Controls.Add(item)
                 item.Show()
             End If
         Next

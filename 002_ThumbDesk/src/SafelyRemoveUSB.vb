@@ -23,7 +23,7 @@ Public Class SafelyRemoveUSB
     ''' </summary>
     Private Sub CloseProgramsAndExit(ByVal mode As String)
         Taskbar.ExitMode = mode
-        For Each item As TaskBarItem In Taskbar.FlowLayoutPanel1.Controls
+        For Each item As TaskBarItem In Taskbar.ItemsPanel.Controls
             If force Then
                 First.forceQuit(item.window)
             Else

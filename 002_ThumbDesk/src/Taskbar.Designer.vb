@@ -27,13 +27,13 @@ Partial Class Taskbar
         Me.TimeLabelTimer = New System.Windows.Forms.Timer(Me.components)
         Me.EjectButton = New System.Windows.Forms.PictureBox
         Me.ContextMenuStripEjectButton = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItemQuit = New System.Windows.Forms.ToolStripMenuItem
         Me.WaitingForCloseTimer = New System.Windows.Forms.Timer(Me.components)
-        Me.Button5 = New System.Windows.Forms.PictureBox
+        Me.StartButton = New System.Windows.Forms.PictureBox
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.Panel3 = New System.Windows.Forms.Panel
-        Me.FlowLayoutPanel1 = New System.Windows.Forms.Panel
-        Me.Label3 = New System.Windows.Forms.Label
+        Me.ItemsPanel = New System.Windows.Forms.Panel
+        Me.TimeLabel = New System.Windows.Forms.Label
         Me.Warning = New System.Windows.Forms.PictureBox
         Me.PictureBox3 = New System.Windows.Forms.PictureBox
         Me.WarningLabel = New System.Windows.Forms.Label
@@ -45,7 +45,7 @@ Partial Class Taskbar
         Me.TimerEveryMinute = New System.Windows.Forms.Timer(Me.components)
         CType(Me.EjectButton, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ContextMenuStripEjectButton.SuspendLayout()
-        CType(Me.Button5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.StartButton, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         CType(Me.Warning, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -69,30 +69,30 @@ Partial Class Taskbar
         '
         'ContextMenuStripEjectButton
         '
-        Me.ContextMenuStripEjectButton.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2})
+        Me.ContextMenuStripEjectButton.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItemQuit})
         Me.ContextMenuStripEjectButton.Name = "ContextMenuStripEjectButton"
         Me.ContextMenuStripEjectButton.Size = New System.Drawing.Size(164, 26)
         '
-        'ToolStripMenuItem2
+        'ToolStripMenuItemQuit
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(163, 22)
-        Me.ToolStripMenuItem2.Text = "Open Quit Menu"
+        Me.ToolStripMenuItemQuit.Name = "ToolStripMenuItemQuit"
+        Me.ToolStripMenuItemQuit.Size = New System.Drawing.Size(163, 22)
+        Me.ToolStripMenuItemQuit.Text = "Open Quit Menu"
         '
         'WaitingForCloseTimer
         '
         Me.WaitingForCloseTimer.Interval = 1000
         '
-        'Button5
+        'StartButton
         '
-        Me.Button5.AccessibleName = ""
-        Me.Button5.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Button5.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button5.Location = New System.Drawing.Point(0, 0)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(56, 40)
-        Me.Button5.TabIndex = 15
-        Me.Button5.TabStop = False
+        Me.StartButton.AccessibleName = ""
+        Me.StartButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.StartButton.Dock = System.Windows.Forms.DockStyle.Left
+        Me.StartButton.Location = New System.Drawing.Point(0, 0)
+        Me.StartButton.Name = "StartButton"
+        Me.StartButton.Size = New System.Drawing.Size(56, 40)
+        Me.StartButton.TabIndex = 15
+        Me.StartButton.TabStop = False
         '
         'Panel1
         '
@@ -101,8 +101,8 @@ Partial Class Taskbar
         Me.Panel1.BackColor = System.Drawing.Color.DimGray
         Me.Panel1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel1.Controls.Add(Me.Panel3)
-        Me.Panel1.Controls.Add(Me.FlowLayoutPanel1)
-        Me.Panel1.Controls.Add(Me.Label3)
+        Me.Panel1.Controls.Add(Me.ItemsPanel)
+        Me.Panel1.Controls.Add(Me.TimeLabel)
         Me.Panel1.Controls.Add(Me.Warning)
         Me.Panel1.Controls.Add(Me.EjectButton)
         Me.Panel1.Controls.Add(Me.PictureBox3)
@@ -123,29 +123,29 @@ Partial Class Taskbar
         Me.Panel3.TabIndex = 34
         Me.Panel3.Visible = False
         '
-        'FlowLayoutPanel1
+        'ItemsPanel
         '
-        Me.FlowLayoutPanel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Top) _
+        Me.ItemsPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Top) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FlowLayoutPanel1.BackColor = System.Drawing.Color.Transparent
-        Me.FlowLayoutPanel1.Location = New System.Drawing.Point(58, 0)
-        Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
-        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(705, 40)
-        Me.FlowLayoutPanel1.TabIndex = 18
+        Me.ItemsPanel.BackColor = System.Drawing.Color.Transparent
+        Me.ItemsPanel.Location = New System.Drawing.Point(58, 0)
+        Me.ItemsPanel.Name = "ItemsPanel"
+        Me.ItemsPanel.Size = New System.Drawing.Size(705, 40)
+        Me.ItemsPanel.TabIndex = 18
         '
-        'Label3
+        'TimeLabel
         '
-        Me.Label3.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Label3.AutoSize = True
-        Me.Label3.BackColor = System.Drawing.Color.Transparent
-        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label3.ForeColor = System.Drawing.Color.White
-        Me.Label3.Location = New System.Drawing.Point(943, 12)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(61, 15)
-        Me.Label3.TabIndex = 5
-        Me.Label3.Text = "EE:EE:EE"
-        Me.Label3.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.TimeLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TimeLabel.AutoSize = True
+        Me.TimeLabel.BackColor = System.Drawing.Color.Transparent
+        Me.TimeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TimeLabel.ForeColor = System.Drawing.Color.White
+        Me.TimeLabel.Location = New System.Drawing.Point(943, 12)
+        Me.TimeLabel.Name = "TimeLabel"
+        Me.TimeLabel.Size = New System.Drawing.Size(61, 15)
+        Me.TimeLabel.TabIndex = 5
+        Me.TimeLabel.Text = "EE:EE:EE"
+        Me.TimeLabel.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Warning
         '
@@ -220,7 +220,7 @@ Partial Class Taskbar
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(1014, 40)
-        Me.Controls.Add(Me.Button5)
+        Me.Controls.Add(Me.StartButton)
         Me.Controls.Add(Me.Panel1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -231,7 +231,7 @@ Partial Class Taskbar
         Me.TransparencyKey = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         CType(Me.EjectButton, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ContextMenuStripEjectButton.ResumeLayout(False)
-        CType(Me.Button5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.StartButton, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         CType(Me.Warning, System.ComponentModel.ISupportInitialize).EndInit()
@@ -241,14 +241,14 @@ Partial Class Taskbar
     End Sub
     Friend WithEvents TimeLabelTimer As System.Windows.Forms.Timer
     Friend WithEvents WaitingForCloseTimer As System.Windows.Forms.Timer
-    Friend WithEvents Button5 As System.Windows.Forms.PictureBox
+    Friend WithEvents StartButton As System.Windows.Forms.PictureBox
     Friend WithEvents EjectButton As System.Windows.Forms.PictureBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.Panel
+    Friend WithEvents ItemsPanel As System.Windows.Forms.Panel
     Friend WithEvents Warning As System.Windows.Forms.PictureBox
     Friend WithEvents WarningLabel As System.Windows.Forms.Label
     Friend WithEvents ContextMenuStripEjectButton As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemQuit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
@@ -257,5 +257,5 @@ Partial Class Taskbar
     Friend WithEvents TimerStartup As System.Windows.Forms.Timer
     Friend WithEvents TimerClosedown As System.Windows.Forms.Timer
     Friend WithEvents TimerEveryMinute As System.Windows.Forms.Timer
-    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TimeLabel As System.Windows.Forms.Label
 End Class

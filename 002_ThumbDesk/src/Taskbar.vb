@@ -20,7 +20,7 @@ Public Class Taskbar
     Private MyDriveInfo As New System.IO.DriveInfo(First.USBDrivePath.Substring(0, 2))
     Private MyDriveInfoWarning As Boolean = False
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Taskbar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.BringToFront()
         ' The bar spans the working area. It starts 12 px above MyTaskBar.Top so the fade-in can
@@ -30,7 +30,7 @@ Public Class Taskbar
         Me.Top = MyTaskBar.Top - 12
         w_areaheight = My.Computer.Screen.WorkingArea.Height
         startcolor = 0
-        Button5.Image = First.Startimg
+        StartButton.Image = First.Startimg
         Panel1.BackgroundImage = First.Taskbarimg
         Me.Icon = My.Resources.thumbdesk
         ' Only a warning here; loading continues.
@@ -39,32 +39,32 @@ Public Class Taskbar
         End If
         TimerStartup.Enabled = True
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeLabelTimer.Tick
-        Label3.Text = TimeString
+    Private Sub TimeLabelTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeLabelTimer.Tick
+        TimeLabel.Text = TimeString
     End Sub
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub StartButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButton.Click
         Startmenu.Show()
         ' Once this is 1, the hover and leave handlers stop swapping the image. In this file only
-        ' Form1_Load sets it back to 0.
+        ' Taskbar_Load sets it back to 0.
         startcolor = 1
         Try
-            Button5.Image = First.Startcli
+            StartButton.Image = First.Startcli
         Catch EX As Exception
         End Try
     End Sub
-    Private Sub Button5_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.MouseLeave
+    Private Sub StartButton_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButton.MouseLeave
         If startcolor = 0 Then
             Try
-                Button5.Image = First.Startimg
+                StartButton.Image = First.Startimg
             Catch EX As Exception
             End Try
         ElseIf startcolor = 1 Then
         End If
     End Sub
-    Private Sub Button5_MouseMove1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button5.MouseMove
+    Private Sub StartButton_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles StartButton.MouseMove
         If startcolor = 0 Then
             Try
-                Button5.Image = First.Startmou
+                StartButton.Image = First.Startmou
             Catch EX As Exception
             End Try
         ElseIf startcolor = 1 Then
@@ -74,7 +74,7 @@ Public Class Taskbar
     ''' Fires on mouse up. Only the left button opens the eject window, because the right button
     ''' already opens ContextMenuStripEjectButton.
     ''' </summary>
-    Public Sub EjectButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EjectButton.MouseUp
+    Public Sub EjectButton_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EjectButton.MouseUp
         If e.Button = MouseButtons.Left Then
             SafelyRemoveUSB.Show()
             SafelyRemoveUSB.Focus()
@@ -82,12 +82,12 @@ Public Class Taskbar
         End If
     End Sub
     ''' <summary>
-    ''' Polls once a second until FlowLayoutPanel1 has no child controls left. Only then does
+    ''' Polls once a second until ItemsPanel has no child controls left. Only then does
     ''' shutdown go on.
     ''' </summary>
     Private Sub WaitingForCloseTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WaitingForCloseTimer.Tick
         Dim i As Integer = 0
-        For Each c As Object In FlowLayoutPanel1.Controls
+        For Each c As Object In ItemsPanel.Controls
             i += 1
         Next
         If i = 0 Then
@@ -111,11 +111,11 @@ Public Class Taskbar
         MsgBox("A high contrast theme is used on this computer, which is unsupported. Please temporarly set the current theme to default. ThumbDesk will now exit. (E456)", MsgBoxStyle.Critical)
         Application.Exit()
     End Sub
-    Private Sub ToolStripMenuItemQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub ToolStripMenuItemQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemQuit.Click
         SafelyRemoveUSB.force = True
         SafelyRemoveUSB.Show()
     End Sub
-    Private Sub Panel3_MouseMove1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel3.MouseMove
+    Private Sub Panel3_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel3.MouseMove
         TimerHideST.Enabled = False
         TimerShowST.Enabled = True
     End Sub
@@ -157,7 +157,7 @@ Public Class Taskbar
     ''' <summary>
     ''' Each 50 ms tick moves the bar down 1 px and raises opacity from 0 by 0.06. After about 13
     ''' ticks it passes 0.7 and snaps to MyTaskBar.Top at 0.8, which ends the 12 px slide started in
-    ''' Form1_Load.
+    ''' Taskbar_Load.
     ''' </summary>
     Private Sub TimerStartup_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerStartup.Tick
         Me.Top = Me.Top + 1

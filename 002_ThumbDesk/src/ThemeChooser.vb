@@ -17,9 +17,9 @@ Public Class ThemeChooser
     Private Sub ThemeListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThemeListBox.SelectedIndexChanged
         First.LoadTheme(ThemeListBox.SelectedItem)
         First.SaveVariables()
-        Taskbar.Button5.Image = First.Startimg
+        Taskbar.StartButton.Image = First.Startimg
         Taskbar.Panel1.BackgroundImage = First.Taskbarimg
-        For Each item As TaskBarItem In Taskbar.FlowLayoutPanel1.Controls
+        For Each item As TaskBarItem In Taskbar.ItemsPanel.Controls
             item.Panel1.BackgroundImage = First.Taskbaritemimg
         Next
     End Sub

@@ -270,7 +270,7 @@ Public Class Startmenu
     End Sub
 
     Private Sub HideMeTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles HideMeTimer.Tick
-        Taskbar.Button5.Image = First.Startmou
+        Taskbar.StartButton.Image = First.Startmou
         ' Stops a fade-in still running, so the two timers do not change opacity against each
         ' other.
         If (ShowMeTimer.Enabled = True) Then
@@ -280,7 +280,7 @@ Public Class Startmenu
             HideMeTimer.Enabled = False
             Taskbar.startcolor = 0
 
-            Taskbar.Button5.Image = First.Startimg
+            Taskbar.StartButton.Image = First.Startimg
             Opacity = 0.0
             ' Returns to the lower start position, so the next show repeats the same rise.
             Me.Top = ((My.Computer.Screen.WorkingArea.Top + My.Computer.Screen.WorkingArea.Height) - Me.Height) + 2 + 20
