@@ -39,7 +39,7 @@ Public Class DeskTests
                 Dim item As ThumbDesk.TaskBarItem = items(0)
                 Assert.Equal(program.Id, item.window.Process.Id)
                 Assert.StartsWith("Sleeper", item.LabelName.Text)
-                item.ForeQuitToolStripMenuItem.PerformClick()
+                item.ForceQuitToolStripMenuItem.PerformClick()
                 Assert.True(Pump(Function() items.Count = 0))
                 Assert.True(program.HasExited)
             End Sub)

@@ -25,7 +25,7 @@ Partial Class TaskBarItem
         Me.components = New System.ComponentModel.Container()
         Me.LabelName = New System.Windows.Forms.Label()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ForeQuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ForceQuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.IconBox = New System.Windows.Forms.PictureBox()
         Me.TimerMouseLeave = New System.Windows.Forms.Timer(Me.components)
@@ -48,15 +48,15 @@ Partial Class TaskBarItem
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ForeQuitToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ForceQuitToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(130, 26)
         '
-        'ForeQuitToolStripMenuItem
+        'ForceQuitToolStripMenuItem
         '
-        Me.ForeQuitToolStripMenuItem.Name = "ForeQuitToolStripMenuItem"
-        Me.ForeQuitToolStripMenuItem.Size = New System.Drawing.Size(129, 22)
-        Me.ForeQuitToolStripMenuItem.Text = "Force Quit"
+        Me.ForceQuitToolStripMenuItem.Name = "ForceQuitToolStripMenuItem"
+        Me.ForceQuitToolStripMenuItem.Size = New System.Drawing.Size(129, 22)
+        Me.ForceQuitToolStripMenuItem.Text = "Force Quit"
         '
         'Panel1
         '
@@ -103,6 +103,6 @@ Partial Class TaskBarItem
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents IconBox As System.Windows.Forms.PictureBox
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ForeQuitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ForceQuitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TimerMouseLeave As System.Windows.Forms.Timer
 End Class

@@ -19,7 +19,7 @@ Public Class TaskBarItem
         First.activateWindow(window)
     End Sub
 
-    Private Sub ForeQuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForeQuitToolStripMenuItem.Click
+    Private Sub ForceQuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForceQuitToolStripMenuItem.Click
         First.forceQuit(window)
     End Sub
 
