@@ -64,7 +64,7 @@ Public Class StartMenuTests
                 StartDesk(stick)
                 Desk.Forms.First.SetFilemanagerdefaultapps("htm#Apps/Browser.exe")
                 Desk.Forms.Startmenu.Show()
-                Dim button = Desk.Forms.StartmenuItem_DownloadApps.FileManagerButton
+                Dim button = Desk.Forms.StartmenuItem_DownloadApps.DownloadAppsButton
                 button.PerformClick()
                 Assert.StartsWith("Download new apps", button.Text)
                 Assert.False(Pump(Function() File.Exists(stick & "opened"), 1))

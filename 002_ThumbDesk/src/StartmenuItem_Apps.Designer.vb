@@ -23,7 +23,7 @@ Partial Class StartmenuItem_Apps
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.FileManagerButton = New System.Windows.Forms.Button()
+        Me.AppsButton = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.IconBox1 = New System.Windows.Forms.PictureBox()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -31,29 +31,29 @@ Partial Class StartmenuItem_Apps
         CType(Me.IconBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'FileManagerButton
+        'AppsButton
         '
-        Me.FileManagerButton.BackColor = System.Drawing.Color.White
-        Me.FileManagerButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.FileManagerButton.FlatAppearance.BorderColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatAppearance.BorderSize = 0
-        Me.FileManagerButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.FileManagerButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FileManagerButton.ForeColor = System.Drawing.Color.Black
-        Me.FileManagerButton.Location = New System.Drawing.Point(0, 0)
-        Me.FileManagerButton.Name = "FileManagerButton"
-        Me.FileManagerButton.Size = New System.Drawing.Size(273, 43)
-        Me.FileManagerButton.TabIndex = 6
-        Me.FileManagerButton.Text = "Manage Apps"
-        Me.FileManagerButton.UseVisualStyleBackColor = False
+        Me.AppsButton.BackColor = System.Drawing.Color.White
+        Me.AppsButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.AppsButton.FlatAppearance.BorderColor = System.Drawing.Color.White
+        Me.AppsButton.FlatAppearance.BorderSize = 0
+        Me.AppsButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
+        Me.AppsButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.White
+        Me.AppsButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.AppsButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.AppsButton.ForeColor = System.Drawing.Color.Black
+        Me.AppsButton.Location = New System.Drawing.Point(0, 0)
+        Me.AppsButton.Name = "AppsButton"
+        Me.AppsButton.Size = New System.Drawing.Size(273, 43)
+        Me.AppsButton.TabIndex = 6
+        Me.AppsButton.Text = "Manage Apps"
+        Me.AppsButton.UseVisualStyleBackColor = False
         '
         'Panel1
         '
         Me.Panel1.BackColor = System.Drawing.Color.Transparent
         Me.Panel1.Controls.Add(Me.IconBox1)
-        Me.Panel1.Controls.Add(Me.FileManagerButton)
+        Me.Panel1.Controls.Add(Me.AppsButton)
         Me.Panel1.Location = New System.Drawing.Point(-1, -1)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(273, 43)
@@ -89,7 +89,7 @@ Partial Class StartmenuItem_Apps
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents FileManagerButton As System.Windows.Forms.Button
+    Friend WithEvents AppsButton As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents IconBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents Timer1 As System.Windows.Forms.Timer

@@ -1,12 +1,12 @@
 Public Class StartmenuItem_Apps
 
-    Private Sub StartmenuItem_FileManager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        FileManagerButton.BackgroundImage = First.Menuitemimg
+    Private Sub StartmenuItem_Apps_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AppsButton.BackgroundImage = First.Menuitemimg
         ' With the button as parent, the icon's transparent background shows the button's image.
-        IconBox1.Parent = FileManagerButton
+        IconBox1.Parent = AppsButton
     End Sub
 
-    Private Sub FileManagerButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileManagerButton.Click, IconBox1.Click, Panel1.Click
+    Private Sub AppsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AppsButton.Click, IconBox1.Click, Panel1.Click
         Startmenu.HideMeTimer.Enabled = True
         ' Opening waits until this click handler has returned.
         Me.BeginInvoke(New MethodInvoker(AddressOf Open))

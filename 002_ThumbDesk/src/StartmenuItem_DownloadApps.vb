@@ -5,9 +5,9 @@ Public Class StartmenuItem_DownloadApps
         Tapped
     End Enum
     Private buttonmode As mode
-    Private Sub StartmenuItem_FileManager_Load(sender As Object, e As EventArgs) Handles Me.Load
-        FileManagerButton.BackgroundImage = First.Menuitemimg
-        IconBox1.Parent = FileManagerButton
+    Private Sub StartmenuItem_DownloadApps_Load(sender As Object, e As EventArgs) Handles Me.Load
+        DownloadAppsButton.BackgroundImage = First.Menuitemimg
+        IconBox1.Parent = DownloadAppsButton
     End Sub
 
 
@@ -19,11 +19,11 @@ Public Class StartmenuItem_DownloadApps
     ''' Two taps are needed: the first only shows the prompt, the second resets the label and
     ''' launches.
     ''' </summary>
-    Private Sub FileManagerButton_Click(sender As Object, e As EventArgs) Handles FileManagerButton.Click, IconBox1.Click, Panel1.Click
+    Private Sub DownloadAppsButton_Click(sender As Object, e As EventArgs) Handles DownloadAppsButton.Click, IconBox1.Click, Panel1.Click
 
         If buttonmode = mode.Tapped Then
             buttonmode = mode.Normal
-            FileManagerButton.Text = "Download Apps"
+            DownloadAppsButton.Text = "Download Apps"
             Startmenu.HideMeTimer.Enabled = True
             If First.filemanagerdefaultapps.Contains("htm#") Then
                 ' The browser is the text after "htm#" up to the first "!", e.g. "x.htm#b.exe!y"
@@ -39,7 +39,7 @@ Public Class StartmenuItem_DownloadApps
 
         Else
             buttonmode = mode.Tapped
-            FileManagerButton.Text = "Download new apps to" & vbNewLine & "'Apps\' Click to continue"
+            DownloadAppsButton.Text = "Download new apps to" & vbNewLine & "'Apps\' Click to continue"
         End If
     End Sub
     Private Sub Open()

@@ -23,7 +23,7 @@ Partial Class StartmenuItem_Themes
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.FileManagerButton = New System.Windows.Forms.Button()
+        Me.ThemesButton = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.IconBox1 = New System.Windows.Forms.PictureBox()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -31,29 +31,29 @@ Partial Class StartmenuItem_Themes
         CType(Me.IconBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'FileManagerButton
+        'ThemesButton
         '
-        Me.FileManagerButton.BackColor = System.Drawing.Color.White
-        Me.FileManagerButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.FileManagerButton.FlatAppearance.BorderColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatAppearance.BorderSize = 0
-        Me.FileManagerButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.FileManagerButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FileManagerButton.ForeColor = System.Drawing.Color.Black
-        Me.FileManagerButton.Location = New System.Drawing.Point(0, 0)
-        Me.FileManagerButton.Name = "FileManagerButton"
-        Me.FileManagerButton.Size = New System.Drawing.Size(273, 43)
-        Me.FileManagerButton.TabIndex = 6
-        Me.FileManagerButton.Text = "Change Theme"
-        Me.FileManagerButton.UseVisualStyleBackColor = False
+        Me.ThemesButton.BackColor = System.Drawing.Color.White
+        Me.ThemesButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.ThemesButton.FlatAppearance.BorderColor = System.Drawing.Color.White
+        Me.ThemesButton.FlatAppearance.BorderSize = 0
+        Me.ThemesButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
+        Me.ThemesButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.White
+        Me.ThemesButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.ThemesButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ThemesButton.ForeColor = System.Drawing.Color.Black
+        Me.ThemesButton.Location = New System.Drawing.Point(0, 0)
+        Me.ThemesButton.Name = "ThemesButton"
+        Me.ThemesButton.Size = New System.Drawing.Size(273, 43)
+        Me.ThemesButton.TabIndex = 6
+        Me.ThemesButton.Text = "Change Theme"
+        Me.ThemesButton.UseVisualStyleBackColor = False
         '
         'Panel1
         '
         Me.Panel1.BackColor = System.Drawing.Color.Transparent
         Me.Panel1.Controls.Add(Me.IconBox1)
-        Me.Panel1.Controls.Add(Me.FileManagerButton)
+        Me.Panel1.Controls.Add(Me.ThemesButton)
         Me.Panel1.Location = New System.Drawing.Point(-1, -1)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(273, 43)
@@ -89,7 +89,7 @@ Partial Class StartmenuItem_Themes
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents FileManagerButton As System.Windows.Forms.Button
+    Friend WithEvents ThemesButton As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents IconBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents Timer1 As System.Windows.Forms.Timer

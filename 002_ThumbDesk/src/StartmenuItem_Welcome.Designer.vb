@@ -23,7 +23,7 @@ Partial Class StartmenuItem_Welcome
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.FileManagerButton = New System.Windows.Forms.Button()
+        Me.WelcomeButton = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.IconBox1 = New System.Windows.Forms.PictureBox()
@@ -31,28 +31,28 @@ Partial Class StartmenuItem_Welcome
         CType(Me.IconBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'FileManagerButton
+        'WelcomeButton
         '
-        Me.FileManagerButton.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.WelcomeButton.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.FileManagerButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer))
-        Me.FileManagerButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.FileManagerButton.Enabled = False
-        Me.FileManagerButton.FlatAppearance.BorderColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatAppearance.BorderSize = 0
-        Me.FileManagerButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.White
-        Me.FileManagerButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.FileManagerButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FileManagerButton.ForeColor = System.Drawing.Color.Black
-        Me.FileManagerButton.Location = New System.Drawing.Point(24, 0)
-        Me.FileManagerButton.Name = "FileManagerButton"
-        Me.FileManagerButton.Size = New System.Drawing.Size(240, 102)
-        Me.FileManagerButton.TabIndex = 6
-        Me.FileManagerButton.Text = "Welcome to ThumbDesk!" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "You do not yet have any" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "portable applic" & _
+        Me.WelcomeButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer))
+        Me.WelcomeButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.WelcomeButton.Enabled = False
+        Me.WelcomeButton.FlatAppearance.BorderColor = System.Drawing.Color.White
+        Me.WelcomeButton.FlatAppearance.BorderSize = 0
+        Me.WelcomeButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
+        Me.WelcomeButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.White
+        Me.WelcomeButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.WelcomeButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.WelcomeButton.ForeColor = System.Drawing.Color.Black
+        Me.WelcomeButton.Location = New System.Drawing.Point(24, 0)
+        Me.WelcomeButton.Name = "WelcomeButton"
+        Me.WelcomeButton.Size = New System.Drawing.Size(240, 102)
+        Me.WelcomeButton.TabIndex = 6
+        Me.WelcomeButton.Text = "Welcome to ThumbDesk!" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "You do not yet have any" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "portable applic" & _
             "ations installed"
-        Me.FileManagerButton.UseVisualStyleBackColor = False
+        Me.WelcomeButton.UseVisualStyleBackColor = False
         '
         'Panel1
         '
@@ -61,7 +61,7 @@ Partial Class StartmenuItem_Welcome
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(230, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.Panel1.Controls.Add(Me.IconBox1)
-        Me.Panel1.Controls.Add(Me.FileManagerButton)
+        Me.Panel1.Controls.Add(Me.WelcomeButton)
         Me.Panel1.Location = New System.Drawing.Point(2, 2)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(267, 102)
@@ -99,7 +99,7 @@ Partial Class StartmenuItem_Welcome
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents FileManagerButton As System.Windows.Forms.Button
+    Friend WithEvents WelcomeButton As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents IconBox1 As System.Windows.Forms.PictureBox
