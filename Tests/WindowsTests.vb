@@ -138,7 +138,7 @@ Public Class WindowsTests
                 Dim window = Desk.Forms.DefaultApplications
                 window.AppListBox.Items(1).Selected = True
                 window.Button_Remove.PerformClick()
-                window.Button7.PerformClick()
+                window.Button_Save.PerformClick()
                 Assert.Contains("filemanagerdefaultapps=txt#Apps/Toucher.exe!rtf#Apps/Toucher.exe", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
                 Assert.True(window.IsDisposed)
                 Assert.True(Desk.Forms.FileManager.Visible)
@@ -165,7 +165,7 @@ Public Class WindowsTests
                 Using cancel As Timer = Answer("Cancel")
                     window.Button_Rename.PerformClick()
                 End Using
-                window.Button7.PerformClick()
+                window.Button_Save.PerformClick()
                 Assert.Contains("applications=C#Apps/C.exe#Apps/C.exe!A#Apps/A.exe#Apps/A.exe!B#Apps/B.exe#Documents/B.png", File.ReadAllLines(stick & "Apps/ThumbDesk-Settings/Settings.txt"))
             End Sub)
     End Sub

@@ -29,7 +29,7 @@ Partial Class ConfigureApplications
         Me.Button_Up = New System.Windows.Forms.Button()
         Me.Button_Remove = New System.Windows.Forms.Button()
         Me.Button_Add = New System.Windows.Forms.Button()
-        Me.Button7 = New System.Windows.Forms.Button()
+        Me.Button_Save = New System.Windows.Forms.Button()
         Me.OpenFileDialogIcon = New System.Windows.Forms.OpenFileDialog()
         Me.OpenFileDialogOpenWith = New System.Windows.Forms.OpenFileDialog()
         Me.Button_Uninstall = New System.Windows.Forms.Button()
@@ -127,18 +127,18 @@ Partial Class ConfigureApplications
         Me.Button_Add.Text = "&Add"
         Me.Button_Add.UseVisualStyleBackColor = True
         '
-        'Button7
+        'Button_Save
         '
-        Me.Button7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button7.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        Me.Button7.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Button7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button7.Location = New System.Drawing.Point(245, 386)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(119, 40)
-        Me.Button7.TabIndex = 1
-        Me.Button7.Text = "&Save changes"
-        Me.Button7.UseVisualStyleBackColor = False
+        Me.Button_Save.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Save.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Button_Save.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Button_Save.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Save.Location = New System.Drawing.Point(245, 386)
+        Me.Button_Save.Name = "Button_Save"
+        Me.Button_Save.Size = New System.Drawing.Size(119, 40)
+        Me.Button_Save.TabIndex = 1
+        Me.Button_Save.Text = "&Save changes"
+        Me.Button_Save.UseVisualStyleBackColor = False
         '
         'OpenFileDialogIcon
         '
@@ -304,7 +304,7 @@ Partial Class ConfigureApplications
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Button_Uninstall)
         Me.Controls.Add(Me.Panel6)
-        Me.Controls.Add(Me.Button7)
+        Me.Controls.Add(Me.Button_Save)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Button_Icon)
         Me.Controls.Add(Me.Button_Add)
@@ -335,7 +335,7 @@ Partial Class ConfigureApplications
     Friend WithEvents Button_Add As System.Windows.Forms.Button
     Friend WithEvents Button_Icon As System.Windows.Forms.Button
     Friend WithEvents Button_Rename As System.Windows.Forms.Button
-    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button_Save As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialogIcon As System.Windows.Forms.OpenFileDialog
     Friend WithEvents OpenFileDialogOpenWith As System.Windows.Forms.OpenFileDialog
     Friend WithEvents Panel5 As System.Windows.Forms.Panel

@@ -57,23 +57,24 @@ Public Class ConfigureApplications
     Private Sub RefreshData()
         AppListBox.Items.Clear()
         If First.applications.Length > 0 Then
-            ' Parsing expects the format written by Button7_Click, with at least three "#" fields
-            ' per entry. A name or path containing "#" or "!" would split into the wrong fields.
+            ' Parsing expects the format written by SavePortableApps, with at least three "#"
+            ' fields per entry. A name or path containing "#" or "!" would split into the wrong
+            ' fields.
             Dim ApplicationList() As String = First.applications.Split("!"c)
-            Dim ext As String
-            For Each ext In ApplicationList
+            Dim app As String
+            For Each app In ApplicationList
                 Dim ListViewItem1 As New ListViewItem
-                ListViewItem1.Text = ext.Split("#"c)(0)
-                ListViewItem1.SubItems.Add(ext.Split("#"c)(1))
+                ListViewItem1.Text = app.Split("#"c)(0)
+                ListViewItem1.SubItems.Add(app.Split("#"c)(1))
                 ' An icon file that is gone gives Nothing, and the app is listed with no picture.
-                Dim icon As Icon = StartmenuItem.ReturnIcon(ext.Split("#"c)(2), 0, False)
+                Dim icon As Icon = StartmenuItem.ReturnIcon(app.Split("#"c)(2), 0, False)
                 If icon IsNot Nothing Then
                     ImageList1.Images.Add(icon.ToBitmap)
                     ' The icon path doubles as the image key, so the item finds its picture by that
                     ' path.
-                    ImageList1.Images.SetKeyName(ImageList1.Images.Count - 1, ext.Split("#"c)(2))
+                    ImageList1.Images.SetKeyName(ImageList1.Images.Count - 1, app.Split("#"c)(2))
                 End If
-                ListViewItem1.ImageKey = ext.Split("#"c)(2)
+                ListViewItem1.ImageKey = app.Split("#"c)(2)
                 AppListBox.Items.Add(ListViewItem1)
             Next
         End If
@@ -88,18 +89,18 @@ Public Class ConfigureApplications
     End Sub
     Private Sub OpenFileDialogAdd_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogAdd.FileOk
         Me.TopMost = True
-        Dim item As String = OpenFileDialogAdd.SafeFileName
+        Dim appname As String = OpenFileDialogAdd.SafeFileName
         ' This assumes a four-character extension such as ".exe", so "notepad.exe" becomes
         ' "notepad".
-        item = item.Remove(item.Length - 4, 4)
+        appname = appname.Remove(appname.Length - 4, 4)
         ' The same path is used for the Path column, the icon source and the image key.
-        Dim appname As String = Taskbar.RelativePath(OpenFileDialogAdd.FileName)
+        Dim apppath As String = Taskbar.RelativePath(OpenFileDialogAdd.FileName)
         Dim ListViewItem1 As New ListViewItem
-        ListViewItem1.Text = item
-        ListViewItem1.SubItems.Add(appname)
-        ImageList1.Images.Add(StartmenuItem.ReturnIcon(appname, 0, False).ToBitmap)
-        ImageList1.Images.SetKeyName(ImageList1.Images.Count - 1, appname)
-        ListViewItem1.ImageKey = appname
+        ListViewItem1.Text = appname
+        ListViewItem1.SubItems.Add(apppath)
+        ImageList1.Images.Add(StartmenuItem.ReturnIcon(apppath, 0, False).ToBitmap)
+        ImageList1.Images.SetKeyName(ImageList1.Images.Count - 1, apppath)
+        ListViewItem1.ImageKey = apppath
         AppListBox.Items.Add(ListViewItem1)
         CheckEnabled()
 
@@ -130,7 +131,7 @@ Public Class ConfigureApplications
         AppListBox.Items.Insert(index + 1, SelectedListViewItem)
         CheckEnabled()
     End Sub
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Rename.Click
+    Private Sub RenamePortableApp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Rename.Click
         Me.TopMost = False
         ' Cancelling the box returns an empty string, which leaves the name as it is.
         Dim newname As String = InputBox("Choose a new name for this portable app")
@@ -171,7 +172,7 @@ Public Class ConfigureApplications
     ''' "A#apps\a.exe#apps\a.exe!B#apps\b\b.exe#apps\b\b.exe". The trailing "!" is stripped, and an
     ''' empty list saves "".
     ''' </summary>
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+    Private Sub SavePortableApps(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Save.Click
         Dim appstring As String = ""
         For Each lvi As ListViewItem In AppListBox.Items
             appstring = appstring & lvi.Text & "#" & lvi.SubItems(1).Text & "#" & lvi.ImageKey & "!"
@@ -181,7 +182,7 @@ Public Class ConfigureApplications
         TimerHide.Enabled = True
 
     End Sub
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Uninstall.Click
+    Private Sub UninstallPortableApp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Uninstall.Click
         Me.TopMost = False
         If MsgBox("Are you sure you want to uninstall this portable app?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
             Dim item As String = AppListBox.SelectedItems(0).SubItems(1).Text
@@ -231,7 +232,7 @@ Public Class ConfigureApplications
 
     Private Sub LabelWindowStateClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelWindowStateClose.Click
         ' Closing always saves the list, the same as the save button.
-        Button7.PerformClick()
+        Button_Save.PerformClick()
     End Sub
     Private Sub TimerShow_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerShow.Tick
         ' Opacity rises by 0.1 per tick from 0, so the fade-in takes about ten ticks.

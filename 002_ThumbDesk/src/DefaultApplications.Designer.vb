@@ -25,7 +25,7 @@ Partial Class DefaultApplications
         Me.components = New System.ComponentModel.Container()
         Me.Button_Remove = New System.Windows.Forms.Button()
         Me.Button_Add = New System.Windows.Forms.Button()
-        Me.Button7 = New System.Windows.Forms.Button()
+        Me.Button_Save = New System.Windows.Forms.Button()
         Me.AppListBox = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -66,18 +66,18 @@ Partial Class DefaultApplications
         Me.Button_Add.Text = "&Add"
         Me.Button_Add.UseVisualStyleBackColor = True
         '
-        'Button7
+        'Button_Save
         '
-        Me.Button7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button7.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        Me.Button7.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Button7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button7.Location = New System.Drawing.Point(494, 119)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(119, 40)
-        Me.Button7.TabIndex = 1
-        Me.Button7.Text = "&Save changes"
-        Me.Button7.UseVisualStyleBackColor = False
+        Me.Button_Save.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button_Save.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Button_Save.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Button_Save.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button_Save.Location = New System.Drawing.Point(494, 119)
+        Me.Button_Save.Name = "Button_Save"
+        Me.Button_Save.Size = New System.Drawing.Size(119, 40)
+        Me.Button_Save.TabIndex = 1
+        Me.Button_Save.Text = "&Save changes"
+        Me.Button_Save.UseVisualStyleBackColor = False
         '
         'AppListBox
         '
@@ -205,7 +205,7 @@ Partial Class DefaultApplications
         Me.ClientSize = New System.Drawing.Size(621, 168)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Panel6)
-        Me.Controls.Add(Me.Button7)
+        Me.Controls.Add(Me.Button_Save)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Button_Add)
         Me.Controls.Add(Me.LabelWindowStateClose)
@@ -227,7 +227,7 @@ Partial Class DefaultApplications
     End Sub
     Friend WithEvents Button_Remove As System.Windows.Forms.Button
     Friend WithEvents Button_Add As System.Windows.Forms.Button
-    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button_Save As System.Windows.Forms.Button
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -8,7 +8,7 @@ Public Class DefaultApplications
     Dim currentsizewidth As Integer
     Dim newextension As String
 
-    Private Sub ConfigureApplications_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DefaultApplications_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Places the window 10 px from the left and bottom edges of the working area.
         Top = My.Computer.Screen.WorkingArea.Height - Me.Height - 10
         Left = 10
@@ -74,7 +74,7 @@ Public Class DefaultApplications
         End If
     End Sub
 
-    Private Sub AddPortableApp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Add.Click
+    Private Sub AddDefaultApp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Add.Click
         ' TopMost is lowered so the input box and file dialog can appear above this window, and
         ' raised again once they close. With no extension given, no program is asked for.
         TopMost = False
@@ -84,17 +84,17 @@ Public Class DefaultApplications
     End Sub
     Private Sub OpenFileDialogAdd_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogAdd.FileOk
         TopMost = True
-        Dim imagestr As String = Taskbar.RelativePath(OpenFileDialogAdd.FileName)
+        Dim apppath As String = Taskbar.RelativePath(OpenFileDialogAdd.FileName)
         Dim NewItem As New ListViewItem
         NewItem.Text = newextension
-        NewItem.SubItems.Add(imagestr)
-        ImageList1.Images.Add(StartmenuItem.ReturnIcon(imagestr, 0, True).ToBitmap)
-        ImageList1.Images.SetKeyName(ImageList1.Images.Count - 1, imagestr)
-        NewItem.ImageKey = imagestr
+        NewItem.SubItems.Add(apppath)
+        ImageList1.Images.Add(StartmenuItem.ReturnIcon(apppath, 0, True).ToBitmap)
+        ImageList1.Images.SetKeyName(ImageList1.Images.Count - 1, apppath)
+        NewItem.ImageKey = apppath
         AppListBox.Items.Add(NewItem)
         CheckEnabled()
     End Sub
-    Private Sub RemovePortableApp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Remove.Click
+    Private Sub RemoveDefaultApp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Remove.Click
         ' Remove is enabled only while an item is selected, and MultiSelect is off, so index 0 is
         ' the single selection.
         AppListBox.Items.Remove(AppListBox.SelectedItems(0))
@@ -105,7 +105,7 @@ Public Class DefaultApplications
         CheckEnabled()
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+    Private Sub SaveDefaultApps(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Save.Click
         Dim newdefaultapps As String = ""
         For Each item As ListViewItem In AppListBox.Items
             ' Writes the same 'ext#path!' format that RefreshData reads; the trailing '!' is cut
@@ -130,7 +130,7 @@ Public Class DefaultApplications
     ''' Closing goes through the save button, so edits are kept rather than discarded.
     ''' </summary>
     Private Sub LabelWindowStateClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelWindowStateClose.Click
-        Button7.PerformClick()
+        Button_Save.PerformClick()
 
     End Sub
 
