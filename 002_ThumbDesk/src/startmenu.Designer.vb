@@ -28,8 +28,8 @@ Partial Class Startmenu
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.ListViewSearch = New System.Windows.Forms.ListView()
-        Me.ColumnHeader0 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.ColumnHeader05 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeaderName = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeaderLocation = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.ShowMeTimer = New System.Windows.Forms.Timer(Me.components)
@@ -80,7 +80,7 @@ Partial Class Startmenu
         Me.ListViewSearch.Activation = System.Windows.Forms.ItemActivation.TwoClick
         Me.ListViewSearch.AllowColumnReorder = True
         Me.ListViewSearch.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ListViewSearch.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader0, Me.ColumnHeader05})
+        Me.ListViewSearch.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeaderName, Me.ColumnHeaderLocation})
         Me.ListViewSearch.FullRowSelect = True
         Me.ListViewSearch.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.ListViewSearch.Location = New System.Drawing.Point(14, 64)
@@ -93,15 +93,15 @@ Partial Class Startmenu
         Me.ListViewSearch.View = System.Windows.Forms.View.Details
         Me.ListViewSearch.Visible = False
         '
-        'ColumnHeader0
+        'ColumnHeaderName
         '
-        Me.ColumnHeader0.Text = "Name"
-        Me.ColumnHeader0.Width = 122
+        Me.ColumnHeaderName.Text = "Name"
+        Me.ColumnHeaderName.Width = 122
         '
-        'ColumnHeader05
+        'ColumnHeaderLocation
         '
-        Me.ColumnHeader05.Text = "Location"
-        Me.ColumnHeader05.Width = 146
+        Me.ColumnHeaderLocation.Text = "Location"
+        Me.ColumnHeaderLocation.Width = 146
         '
         'FlowLayoutPanel1
         '
@@ -183,8 +183,8 @@ Partial Class Startmenu
     Friend WithEvents ApplicationsPanel As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents ListViewSearch As System.Windows.Forms.ListView
-    Friend WithEvents ColumnHeader0 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ColumnHeader05 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeaderName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeaderLocation As System.Windows.Forms.ColumnHeader
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel

@@ -33,15 +33,14 @@ Public Class Startmenu
         ' Paths in First.scanned are "!"-separated and were handled on an earlier load. Only paths
         ' not listed there are added to data, so existing entries are not duplicated.
         Dim scanneddata As String() = scanned.Split("!")
-        For Each file As String In IO.Directory.EnumerateFiles("Apps").Union(IO.Directory.EnumerateDirectories("Apps")).ToArray
-            Dim run As Boolean = False
-            Dim path As String = file
+        For Each path As String In IO.Directory.EnumerateFiles("Apps").Union(IO.Directory.EnumerateDirectories("Apps")).ToArray
+            Dim scannedbefore As Boolean = False
             For Each item In scanneddata
                 If path = item Then
-                    run = True
+                    scannedbefore = True
                 End If
             Next
-            If run = False Then
+            If scannedbefore = False Then
                 If scanned.Length > 0 Then
                     scanned += "!"
                 End If
@@ -85,7 +84,7 @@ Public Class Startmenu
 
         ' Paths that no longer exist are dropped from scanned, so a program copied back later is
         ' scanned again.
-        For Each item As String In scanned.Clone.split("!")
+        For Each item As String In scanned.Split("!")
             If IO.Directory.Exists(item) = False And IO.File.Exists(item) = False Then
                 If scanned.Length > 0 Then
                     scanned = String.Join("!", scanned.Split("!").Where(Function(other) other <> item))
