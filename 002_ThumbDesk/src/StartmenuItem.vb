@@ -41,7 +41,7 @@ Public Class StartmenuItem
         If IconPath.Contains(".ico") Or IconPath.Contains(".exe") Then
             Try
                 ' No icon means Nothing, and ToBitmap throws; the catch leaves the box empty.
-                Me.IconBox.Image = ReturnIcon(Me.Tag.Substring(Me.Tag.LastIndexOf("#") + 1), 0).ToBitmap
+                Me.IconBox.Image = ReturnIcon(IconPath, 0).ToBitmap
             Catch ex As Exception
 
             End Try
