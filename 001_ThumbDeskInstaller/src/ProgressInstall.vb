@@ -11,8 +11,7 @@ Public Class ProgressInstall
         ' backslash. ThankYou relies on this when launching the program.
         If Not InstallLocation.EndsWith("\") Then InstallLocation &= "\"
 
-        Dim ThumbDesk1() As Byte = My.Resources.ThumbDesk1
-        File.WriteAllBytes(InstallLocation & "ThumbDesk.exe", ThumbDesk1)
+        File.WriteAllBytes(InstallLocation & "ThumbDesk.exe", My.Resources.ThumbDesk1)
 
         ' A failure writing or hiding Autorun.inf is ignored, and the rest of the install still
         ' runs.
@@ -30,10 +29,8 @@ Public Class ProgressInstall
         IO.Directory.CreateDirectory(InstallLocation & "Documents")
         IO.Directory.CreateDirectory(InstallLocation & "Apps\ThumbDesk-Settings\Themes\Default")
         IO.Directory.CreateDirectory(InstallLocation & "Apps\ThumbDesk-Settings\Filetype-Images\Default")
-        Dim eData() As Byte = My.Resources.e
-        Dim e999() As Byte = My.Resources.e999
-        File.WriteAllBytes(InstallLocation & "Apps\ThumbDesk-Settings\e.txt", eData)
-        File.WriteAllBytes(InstallLocation & "Apps\ThumbDesk-Settings\e999.txt", e999)
+        File.WriteAllBytes(InstallLocation & "Apps\ThumbDesk-Settings\e.txt", My.Resources.e)
+        File.WriteAllBytes(InstallLocation & "Apps\ThumbDesk-Settings\e999.txt", My.Resources.e999)
 
         Dim resources = My.Resources.ResourceManager.GetResourceSet(Globalization.CultureInfo.CurrentCulture, False, True)
         For Each x As DictionaryEntry In resources
